@@ -452,4 +452,196 @@ Partial Public Class Form1
             Next
         Next
     End Sub
+    ''' <summary>
+    ''' Same as PutJiki1_1_Op1_1_Val5nth_1_1_0, but from pod 1.
+    ''' </summary>
+    Public Sub PutJiki1_1_Op1_1_Val5nth_1_1_1(Kazu0 As Integer)
+        Dim t As Integer
+        For t = 0 To 4
+            If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_active(Kazu0, t) = 0 Then
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(Kazu0, t) = ch_Jiki1_1_Op1_1_Px(1) + 24
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(Kazu0, t) = ch_Jiki1_1_Op1_1_Py(1) + 9
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dx(Kazu0, t) = 20
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dy(Kazu0, t) = 20
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_acnt(Kazu0, t) = 0
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(Kazu0, t) = 0
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(Kazu0, t) = 0
+                ch_Jiki1_1_Op1_1_Val5nth_1_1_1_active(Kazu0, t) = 1
+            End If
+        Next
+    End Sub
+    ''' <summary>
+    ''' Same schedule as SetJiki1_1_Op1_1_Val5nth_1_1_0, for the shots of pod 1.
+    ''' </summary>
+    Public Sub SetJiki1_1_Op1_1_Val5nth_1_1_1()
+        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St + 1
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 0 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(0)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 1 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(1)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 2 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(2)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 3 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(3)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 4 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(4)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 5 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(5)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 6 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(6)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 10 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(7)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 11 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(8)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 12 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(9)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 13 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(10)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 14 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(11)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 15 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(12)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 16 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(13)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 20 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(14)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 21 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(15)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 22 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(16)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 23 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(17)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 24 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(18)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 25 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(19)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 26 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(20)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 30 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(21)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 31 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(22)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 32 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(23)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 33 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(24)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 34 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(25)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 35 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(26)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 36 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(27)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 40 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(28)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 41 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(29)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 42 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(30)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 43 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(31)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 44 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(32)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 45 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(33)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 46 Then
+            PutJiki1_1_Op1_1_Val5nth_1_1_1(34)
+        End If
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St >= 50 Then
+            ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 0
+        End If
+    End Sub
+    ''' <summary>
+    ''' Mirror of MoveJiki1_1_Op1_1_Val5nth_1_1_0: the wave starts with -7 steps, so the shots of pod 1
+    ''' swing the other way.
+    ''' </summary>
+    Public Sub MoveJiki1_1_Op1_1_Val5nth_1_1_1()
+        Dim m As Integer
+        Dim t As Integer
+        For m = 0 To 34
+            For t = 0 To 4
+                If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_active(m, t) = 1 Then
+                    ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) + 1
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) >= 1 And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) <= 5 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) - 7
+                    End If
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) >= 6 And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) <= 10 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) + 7
+                    End If
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) >= 11 And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) <= 15 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) + 7
+                    End If
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) >= 16 And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) <= 20 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t) - 7
+                    End If
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) >= 20 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcnt(m, t) = 0
+                    End If
+                    ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) + ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t)
+                    ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dx(m, t) * Math.Cos(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
+                    ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dy(m, t) * Math.Sin(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) >= B720 + 30 + 1600 Then
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) = -2550
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = -3550
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dx(m, t) = 0
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dy(m, t) = 0
+                        ch_Jiki1_1_Op1_1_Val5nth_1_1_1_active(m, t) = 0
+                    End If
+                    Dim n As Integer
+                    For n = 0 To ch_Teki1_1_MAX
+                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                            If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
+                                If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
+                                    If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
+                                        If n >= 0 And n <= 54 Then
+                                            ch_Teki1_1_BonBon(n) = 1
+                                        End If
+                                        If n = 55 And m_GameTime >= 1970 Then
+                                            ch_Teki1_1_BonBon(n) = 1
+                                        End If
+                                        If n >= 56 And n <= ch_Teki1_1_MAX Then
+                                            ch_Teki1_1_BonBon(n) = 1
+                                        End If
+                                    End If
+                                End If
+                            End If
+                        End If
+                    Next
+                End If
+            Next
+        Next
+    End Sub
 End Class

@@ -198,7 +198,7 @@ Partial Class Form1
         '
         Me.picOnScreen1.Location = New System.Drawing.Point(0, 0)
         Me.picOnScreen1.Name = "picOnScreen1"
-        Me.picOnScreen1.Size = New System.Drawing.Size(51, 50)
+        Me.picOnScreen1.Size = New System.Drawing.Size(896, 504)
         Me.picOnScreen1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.picOnScreen1.TabIndex = 0
         Me.picOnScreen1.TabStop = False
