@@ -158,8 +158,8 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Same as MoveJiki1_1_Op1_1_Val1nt_1_1_3, but the wave starts with +4 steps, so y first rises by
-    ''' 100 and then falls back. The _1_1_0 and _1_1_1 streams start this way and the _1_1_2 and _1_1_3
+    ''' Same as MoveJiki1_1_Op1_1_Val1nt_1_1_3, but the wave starts with +4 steps, so y first grows by
+    ''' 100 (down the screen) and then comes back. The _1_1_0 and _1_1_1 streams start this way and the _1_1_2 and _1_1_3
     ''' streams the other, so each pod fires two streams in opposite phase.
     ''' </summary>
     Public Sub MoveJiki1_1_Op1_1_Val1nt_1_1_0()
