@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' frame, two frames a picture, through 18 (item drop) and 20 (coin drop); on the frame after
     ''' 20 it is parked as MoveTeki1_1 parks it and the score rises. Missiles explode the same way
     ''' without score, and the ship's explosion plays over the ship, which carries on after it.
+    ''' The lasers' acnt, the beam length that their hit tests read, grows here too.
     ''' </summary>
     Private Sub DisplayImage()
         Dim bmp As New Bitmap(B1280, B720)
@@ -101,15 +102,19 @@ Partial Public Class Form1
             Next
         Next
 
-        'ボスのレーザー: each beam ends at the boss's front, 215 right of its Px.
+        'ボスのレーザー: each beam grows 40 a frame leftwards until Px - acnt reaches the screen's
+        ' left edge, and is drawn from there to the boss's front, 215 right of its Px.
         If ch_Teki1_1_E55_B_Laser1_1_Active = 1 Then
-            Call DisplayImage_Put(g, picB_Laser1_4, ch_Teki1_1_E55_B_Laser1_1_Px + 215 - picB_Laser1_4.Image.Width, ch_Teki1_1_E55_B_Laser1_1_Py)
+            ch_Teki1_1_E55_B_Laser1_1_acnt = Math.Min(ch_Teki1_1_E55_B_Laser1_1_acnt + 40, Math.Max(0, ch_Teki1_1_E55_B_Laser1_1_Px))
+            Call DisplayImage_Put(g, picB_Laser1_4, ch_Teki1_1_E55_B_Laser1_1_Px - ch_Teki1_1_E55_B_Laser1_1_acnt, ch_Teki1_1_E55_B_Laser1_1_Py, ch_Teki1_1_E55_B_Laser1_1_acnt + 215)
         End If
         If ch_Teki1_1_E55_B_Laser1_2_Active = 1 Then
-            Call DisplayImage_Put(g, picB_Laser1_5, ch_Teki1_1_E55_B_Laser1_2_Px + 215 - picB_Laser1_5.Image.Width, ch_Teki1_1_E55_B_Laser1_2_Py)
+            ch_Teki1_1_E55_B_Laser1_2_acnt = Math.Min(ch_Teki1_1_E55_B_Laser1_2_acnt + 40, Math.Max(0, ch_Teki1_1_E55_B_Laser1_2_Px))
+            Call DisplayImage_Put(g, picB_Laser1_5, ch_Teki1_1_E55_B_Laser1_2_Px - ch_Teki1_1_E55_B_Laser1_2_acnt, ch_Teki1_1_E55_B_Laser1_2_Py, ch_Teki1_1_E55_B_Laser1_2_acnt + 215)
         End If
         If ch_Teki1_1_E55_B_Laser1_3_Active = 1 Then
-            Call DisplayImage_Put(g, picB_Laser1_6, ch_Teki1_1_E55_B_Laser1_3_Px + 215 - picB_Laser1_6.Image.Width, ch_Teki1_1_E55_B_Laser1_3_Py)
+            ch_Teki1_1_E55_B_Laser1_3_acnt = Math.Min(ch_Teki1_1_E55_B_Laser1_3_acnt + 40, Math.Max(0, ch_Teki1_1_E55_B_Laser1_3_Px))
+            Call DisplayImage_Put(g, picB_Laser1_6, ch_Teki1_1_E55_B_Laser1_3_Px - ch_Teki1_1_E55_B_Laser1_3_acnt, ch_Teki1_1_E55_B_Laser1_3_Py, ch_Teki1_1_E55_B_Laser1_3_acnt + 215)
         End If
 
         '自機 (Up and Down change its size) and the two pods
@@ -131,14 +136,19 @@ Partial Public Class Form1
         Call DisplayImage_Val(g, DisplayImage_ShotPic(ch_Jiki1_1_Op1_0_Shot1_1_No), ch_Jiki1_1_Op1_0_Shot1_1_Px, ch_Jiki1_1_Op1_0_Shot1_1_Py, ch_Jiki1_1_Op1_0_Shot1_1_Active)
         Call DisplayImage_Val(g, DisplayImage_ShotPic(ch_Jiki1_1_OP1_1_Shot1_1_No), ch_Jiki1_1_OP1_1_Shot1_1_Px, ch_Jiki1_1_OP1_1_Shot1_1_Py, ch_Jiki1_1_OP1_1_Shot1_1_Active)
 
+        ' The lasers grow 40 a frame, the main shot's speed, from Px until Px + acnt reaches the
+        ' screen's right edge, and are drawn over that span.
         If ch_Jiki1_1_J_Laser1_1_Active = 1 Then
-            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_J_Laser1_1_Px, ch_Jiki1_1_J_Laser1_1_Py)
+            ch_Jiki1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_J_Laser1_1_Px))
+            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_J_Laser1_1_Px, ch_Jiki1_1_J_Laser1_1_Py, ch_Jiki1_1_J_Laser1_1_acnt)
         End If
         If ch_Jiki1_1_Op1_1_0_J_Laser1_1_Active = 1 Then
-            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py)
+            ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px))
+            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py, ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt)
         End If
         If ch_Jiki1_1_Op1_1_1_J_Laser1_1_Active = 1 Then
-            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py)
+            ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px))
+            Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py, ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt)
         End If
 
         Call DisplayImage_Val(g, picMyshot1yg, ch_Jiki1_1_Val36e_1_1_x, ch_Jiki1_1_Val36e_1_1_y, ch_Jiki1_1_Val36e_1_1_active)

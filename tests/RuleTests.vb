@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The rules that the jobs rest on: the boss's late vulnerability, shots retired at the bounds,
-''' the launch cadence and origin of the pods' families, explosions and banners.
+''' the launch cadence and origin of the pods' families, explosions, banners and the lasers' reach.
 ''' </summary>
 Public Class RuleTests
 
@@ -136,6 +136,36 @@ Public Class RuleTests
             active(55) = 0
             g.Tick()
             Assert.Equal(g.Colour("picClear1_1"), g.Frame().GetPixel(centre.X, centre.Y))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LasersGrowToTheScreensEdgeAndHitWhatLiesInTheirLine()
+        Using g As New Game()
+            g.TickTo(201)
+            ' The boss's laser grows leftwards from 216 short of it and reaches the ship on its 11th frame.
+            Dim x As Integer = g.F("ch_Jiki1_1_Px"), y As Integer = g.F("ch_Jiki1_1_Py")
+            Dim px As Integer() = g.F("ch_Teki1_1_Px"), py As Integer() = g.F("ch_Teki1_1_Py")
+            px(55) = x + 60 + 416 + 215 : py(55) = y
+            g.Form.PutTeki1_1_E55_B_Laser1_1()
+            g.Tick(10)
+            Assert.Equal(0, g.F("ch_Jiki1_1_BonBon"))
+            g.Tick()
+            Assert.Equal(1, g.F("ch_Jiki1_1_BonBon"))
+            px(55) = 2550
+
+            ' The ship's laser, in line with the parked enemies (Px 2550), stops at the screen's edge.
+            g.SetF("ch_Jiki1_1_Py", (504 - 30) \ 2 + 15)
+            g.Down(Keys.G) : g.Tick(40)
+            Dim lx As Integer = g.F("ch_Jiki1_1_J_Laser1_1_Px")
+            Assert.Equal(896 - lx, g.F("ch_Jiki1_1_J_Laser1_1_acnt"))
+            Assert.Equal(0, g.Count("ch_Teki1_1_BonBon"))
+            g.Up(Keys.G)
+            px(100) = lx + 300 : py(100) = CInt(g.F("ch_Jiki1_1_Py")) - 15
+            g.Tick()
+            Assert.Equal(1, g.F("ch_Teki1_1_BonBon")(100))
+            g.Tick(5)
+            Assert.Equal(0, g.F("ch_Jiki1_1_J_Laser1_1_Active"))
         End Using
     End Sub
 
