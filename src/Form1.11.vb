@@ -9,9 +9,9 @@ Partial Public Class Form1
         '定期的にシューティングを配置する
         ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_St += 1
         ' The counter goes up before the checks, so after the reset to 0 the next call sees 1. One
-        ' cycle is 20 calls, and PutJiki1_1_Op1_1_Val1nt1d5w_1_1_1 is called for slots 1 to 5 on
-        ' counts 1 to 5.
-        If ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_St = 0 Then
+        ' cycle is 20 calls, and PutJiki1_1_Op1_1_Val1nt1d5w_1_1_1 is called for slot 0 on count 20,
+        ' before the reset, and for slots 1 to 5 on counts 1 to 5.
+        If ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_St = 20 Then
             PutJiki1_1_Op1_1_Val1nt1d5w_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_St = 1 Then
@@ -160,9 +160,9 @@ Partial Public Class Form1
         '発射
         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_St += 1
         ' The counter goes up before the checks, so after the reset to 0 the next call sees 1. One
-        ' cycle is 50 calls, firing slots 1 to 5 at counts 7, 14, 21, 28 and 35, seven calls
-        ' apart.
-        If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_St = 0 Then
+        ' cycle is 50 calls, firing slot 0 at count 50, before the reset, and slots 1 to 5 at
+        ' counts 7, 14, 21, 28 and 35.
+        If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt2d_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_St = 7 Then
@@ -288,7 +288,7 @@ Partial Public Class Form1
         '定期的にショットを配置
         '発射
         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_St += 1
-        If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt2d_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_St = 7 Then
