@@ -112,12 +112,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Call once per frame. The counter is incremented before the checks and spawns slot 1 at 7,
-    ''' slot 2 at 14, and so on up to slot 5 at 35.
+    ''' slot 2 at 14, and so on up to slot 5 at 35, and slot 0 at 50, before the reset.
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt3d_1_1_1()
         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_St += 1
 
-        If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt3d_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_St = 7 Then
@@ -240,13 +240,13 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Spawns slots 1 to 5 on consecutive calls after the counter passes them. The counter wraps at
-    ''' 20, so a new burst of spreads starts every 20 calls.
+    ''' Spawns slot 0 at count 20, before the reset, and slots 1 to 5 on the next five calls. The
+    ''' counter wraps at 20, so a new burst of spreads starts every 20 calls.
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt3d5w_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_St += 1
 
-        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_St = 20 Then
             PutJiki1_1_Op1_1_Val1nt3d5w_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_St = 1 Then
