@@ -61,13 +61,13 @@ Partial Public Class Form1
             If ch_Teki1_1_Bkf1_1_Active(ti1_1, i) = 0 And ch_Teki1_1_Active(ti1_1) = 1 Then
                 ch_Teki1_1_Bkf1_1_Px(ti1_1, i) = PX
                 ch_Teki1_1_Bkf1_1_Py(ti1_1, i) = PY
-                If (i >= 0 And i <= 28) Or (i >= 41 And i <= 49) Then
+                If (ti1_1 >= 0 And ti1_1 <= 28) Or (ti1_1 >= 41 And ti1_1 <= 49) Then
                     ' Dx is 6 to 19 pixels per frame and always positive, so debris drifts right.
                     ' Dy is -1, 0 or +1, with 0 twice as likely as either of the others.
                     ch_Teki1_1_Bkf1_1_Dx(ti1_1, i) = CType(Math.Floor(CType(r.Next(14) + 6, Decimal)), Integer)
                     ch_Teki1_1_Bkf1_1_Dy(ti1_1, i) = CType(Math.Floor(CType(r.Next(2) - r.Next(2), Decimal)), Integer)
                 End If
-                If i >= 29 And i <= 40 Then
+                If ti1_1 >= 29 And ti1_1 <= 40 Then
                     ' This is the faster range: Dx is 6 to 35.
                     ch_Teki1_1_Bkf1_1_Dx(ti1_1, i) = CType(Math.Floor(CType(r.Next(30) + 6, Decimal)), Integer)
                     ch_Teki1_1_Bkf1_1_Dy(ti1_1, i) = CType(Math.Floor(CType(r.Next(2) - r.Next(2), Decimal)), Integer)
@@ -144,11 +144,10 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_0_dx(ti1_1, i) * Math.Cos(Math.PI + ch_Teki1_1_E_Val1_1_0_dr(ti1_1, i)))
                     ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_0_dy(ti1_1, i) * Math.Sin(Math.PI + ch_Teki1_1_E_Val1_1_0_dr(ti1_1, i)))
                 End If
-                ' Only slot 6's position decides the clearing. All seven slots of this enemy are
-                ' parked when slot 6 is more than 30 px outside the B1280 width or 60 px outside
-                ' the B720 height.
-                If ch_Teki1_1_E_Val1_1_0_x(ti1_1, 6) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(ti1_1, 6) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, 6) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, 6) >= B720 + 60 Then
+                ' Each slot's own position decides its clearing. A slot is parked when it is more
+                ' than 30 px outside the B1280 width or 60 px outside the B720 height.
+                If ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) >= B1280 + 30 _
+                 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) >= B720 + 60 Then
                     ' Parking at -5550 keeps the bullet out of the hit test below, which needs x >
                     ' 0.
                     ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) = -5550
@@ -236,8 +235,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_1_dx(ti1_1, i) * Math.Cos(2.9670597283903604 + ch_Teki1_1_E_Val1_1_1_dr(ti1_1, i)))
                     ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_1_dy(ti1_1, i) * Math.Sin(2.9670597283903604 + ch_Teki1_1_E_Val1_1_1_dr(ti1_1, i)))
                 End If
-                If ch_Teki1_1_E_Val1_1_1_x(ti1_1, 6) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(ti1_1, 6) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, 6) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, 6) >= B720 + 60 Then
+                If ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) >= B1280 + 30 _
+                 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) >= B720 + 60 Then
                     ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_1_dx(ti1_1, i) = 0
@@ -313,8 +312,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_2_dx(ti1_1, i) * Math.Cos(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(ti1_1, i)))
                     ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_2_dy(ti1_1, i) * Math.Sin(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(ti1_1, i)))
                 End If
-                If ch_Teki1_1_E_Val1_1_2_x(ti1_1, 6) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(ti1_1, 6) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, 6) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, 6) >= B720 + 60 Then
+                If ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) >= B1280 + 30 _
+                 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) >= B720 + 60 Then
                     ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_2_dx(ti1_1, i) = 0
