@@ -28,9 +28,8 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_3_dx(Kazu0, Kazu1) * System.Math.Cos(System.Math.PI / 1.125 + ch_Teki1_1_E_Val1_1_3_dr(Kazu0, Kazu1)))
 					ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_3_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI / 1.125 + ch_Teki1_1_E_Val1_1_3_dr(Kazu0, Kazu1)))
 				End If
-				' Same rule as Val1_1_4: slot 6 decides for the whole row, and a parked slot 6
-				' keeps parking the others.
-				If ch_Teki1_1_E_Val1_1_3_x(Kazu0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(Kazu0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, 6) >= B720 + 60 Then
+				' Same rule as Val1_1_4: each slot is parked once it leaves the screen.
+				If ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) >= B720 + 60 Then
 					ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_3_dx(Kazu0, Kazu1) = 0
@@ -147,11 +146,10 @@ Partial Public Class Form1
 					' exact angle over a long flight.
 					ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_4_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI / 0.9 + ch_Teki1_1_E_Val1_1_4_dr(Kazu0, Kazu1)))
 				End If
-				' Only slot 6 is tested, so every bullet of this enemy is parked together once the
-				' last one leaves the screen. Parking puts slot 6 at -5550, which passes this test
-				' again. While slot 6 stays parked, any other slot of this enemy is parked on the
-				' next pass.
-				If ch_Teki1_1_E_Val1_1_4_x(Kazu0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(Kazu0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, 6) >= B720 + 60 Then
+				' Each slot is tested on its own, so a bullet is parked once it leaves the screen.
+				' Parking puts the slot at -5550, which passes this test again, so it stays parked
+				' until it is fired.
+				If ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) >= B720 + 60 Then
 					ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_4_dx(Kazu0, Kazu1) = 0
@@ -253,8 +251,8 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_5_dx(Kazu0, Kazu1) * System.Math.Cos(System.Math.PI / 1.2 + ch_Teki1_1_E_Val1_1_5_dr(Kazu0, Kazu1)))
 					ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_5_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI / 1.2 + ch_Teki1_1_E_Val1_1_5_dr(Kazu0, Kazu1)))
 				End If
-				' Slot 6 decides for the whole row, as in Val1_1_4.
-				If ch_Teki1_1_E_Val1_1_5_x(Kazu0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(Kazu0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, 6) >= B720 + 60 Then
+				' Each slot is parked on its own, as in Val1_1_4.
+				If ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) >= B720 + 60 Then
 					ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_5_dx(Kazu0, Kazu1) = 0
@@ -350,8 +348,8 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_6_dx(Kazu0, Kazu1) * System.Math.Cos(System.Math.PI * 7 / 6 + ch_Teki1_1_E_Val1_1_6_dr(Kazu0, Kazu1)))
 					ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_6_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI * 7 / 6 + ch_Teki1_1_E_Val1_1_6_dr(Kazu0, Kazu1)))
 				End If
-				' Slot 6 decides for the whole row, as in Val1_1_4.
-				If ch_Teki1_1_E_Val1_1_6_x(Kazu0, 6) <= -30 Or ch_Teki1_1_E_Val1_1_6_x(Kazu0, 6) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, 6) <= -60 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, 6) >= B720 + 60 Then
+				' Each slot is parked on its own, as in Val1_1_4.
+				If ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) >= B720 + 60 Then
 					ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_6_dx(Kazu0, Kazu1) = 0
