@@ -15,13 +15,12 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_7_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_7_dx(i, j) * Math.Cos(2.443460952792061 + ch_Teki1_1_E_Val1_1_7_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_7_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_7_dy(i, j) * Math.Sin(2.443460952792061 + ch_Teki1_1_E_Val1_1_7_dr(i, j)))
                 End If
-                ' The bounds test reads bullet 6 of the volley for every j, so all seven bullets
-                ' of enemy i are cleared together when bullet 6 leaves the field, not each on its
-                ' own exit.
-                If ch_Teki1_1_E_Val1_1_7_x(i, 6) <= -30 Or
-                   ch_Teki1_1_E_Val1_1_7_x(i, 6) >= B1280 + 30 Or
-                   ch_Teki1_1_E_Val1_1_7_y(i, 6) <= -60 Or
-                   ch_Teki1_1_E_Val1_1_7_y(i, 6) >= B720 + 60 Then
+                ' The bounds test reads bullet j itself, so each bullet of enemy i is cleared on
+                ' its own exit from the field.
+                If ch_Teki1_1_E_Val1_1_7_x(i, j) <= -30 Or
+                   ch_Teki1_1_E_Val1_1_7_x(i, j) >= B1280 + 30 Or
+                   ch_Teki1_1_E_Val1_1_7_y(i, j) <= -60 Or
+                   ch_Teki1_1_E_Val1_1_7_y(i, j) >= B720 + 60 Then
                     ch_Teki1_1_E_Val1_1_7_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_7_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_7_dx(i, j) = 0
@@ -400,11 +399,11 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_8_x(i, j) += CInt(ch_Teki1_1_E_Val1_1_8_dx(i, j) * Math.Cos(3.839724354387525 + ch_Teki1_1_E_Val1_1_8_dr(i, j)))
                     ch_Teki1_1_E_Val1_1_8_y(i, j) += CInt(ch_Teki1_1_E_Val1_1_8_dy(i, j) * Math.Sin(3.839724354387525 + ch_Teki1_1_E_Val1_1_8_dr(i, j)))
                 End If
-                ' As in the other volley, only bullet 6 decides when the whole row is cleared.
-                If ch_Teki1_1_E_Val1_1_8_x(i, 6) <= -30 Or
-                   ch_Teki1_1_E_Val1_1_8_x(i, 6) >= B1280 + 30 Or
-                   ch_Teki1_1_E_Val1_1_8_y(i, 6) <= -60 Or
-                   ch_Teki1_1_E_Val1_1_8_y(i, 6) >= B720 + 60 Then
+                ' As in the other volley, each bullet is cleared on its own exit.
+                If ch_Teki1_1_E_Val1_1_8_x(i, j) <= -30 Or
+                   ch_Teki1_1_E_Val1_1_8_x(i, j) >= B1280 + 30 Or
+                   ch_Teki1_1_E_Val1_1_8_y(i, j) <= -60 Or
+                   ch_Teki1_1_E_Val1_1_8_y(i, j) >= B720 + 60 Then
                     ch_Teki1_1_E_Val1_1_8_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_8_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_8_dx(i, j) = 0
