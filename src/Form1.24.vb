@@ -134,10 +134,9 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_0_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_0_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_0_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_0_dr(i, j)))
                 End If
-                ' The exit test reads slot 6 for every j, so all seven slots of an enemy are
-                ' cleared together once slot 6 is more than 30 px outside horizontally or 60 px
-                ' outside vertically.
-                If (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, 6) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, 6) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, 6) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, 6) >= B720 + 60) Then
+                ' The exit test reads slot j itself, so each slot of an enemy is cleared once it
+                ' is more than 30 px outside horizontally or 60 px outside vertically.
+                If (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_dx(i, j) = 0
@@ -217,7 +216,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(i, j)))
                 End If
-                If (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, 6) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, 6) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, 6) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_dx(i, j) = 0
@@ -293,7 +292,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(i, j)))
                 End If
-                If (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, 6) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, 6) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, 6) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, 6) >= B720 + 60) Then
+                If (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) >= B720 + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_dx(i, j) = 0
