@@ -17,12 +17,11 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_3_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_3_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_3_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_3_dr(i0, i1)))
                 End If
-                ' The bounds test reads slot 6, the last bullet of the volley, for every i1, so
-                ' all seven slots of a row are cleared together once that bullet is 30 px past
-                ' either side or 60 px past the top or bottom. After Init, slot 6 sits at 0,0,
-                ' which passes the test, so a fresh row is never cleared.
-                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, 6) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, 6) >= B720 + 60 Then
+                ' The bounds test reads slot i1 itself, so each slot of a row is cleared once its
+                ' bullet is 30 px past either side or 60 px past the top or bottom. After Init, a
+                ' slot sits at 0,0, inside the bounds, so a fresh row is never cleared.
+                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) >= B1280 + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) >= B720 + 60 Then
                     ' -5550 parks the bullet far off screen. The x > 0 test below then keeps a
                     ' parked bullet from hitting.
                     ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) = -5550
@@ -113,7 +112,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same steps as volley 3: move, clear the row on slot 6 leaving the area, then the hit test.
+    ''' Same steps as volley 3: move, clear each slot on leaving the area, then the hit test.
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_4()
         Dim i0, i1 As Integer
@@ -123,9 +122,9 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(i0, i1)))
                 End If
-                ' As in volley 3, only slot 6 decides when the whole row is cleared.
-                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, 6) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, 6) >= B720 + 60 Then
+                ' As in volley 3, each slot is cleared on its own.
+                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) >= B1280 + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_dx(i0, i1) = 0
@@ -199,7 +198,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same steps as volley 3. Slot 6 alone decides when the row is cleared.
+    ''' Same steps as volley 3. Each slot is cleared on its own.
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_5()
         Dim i0, i1 As Integer
@@ -209,8 +208,8 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(i0, i1)))
                 End If
-                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, 6) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) >= B1280 + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_dx(i0, i1) = 0
@@ -280,7 +279,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Same steps as volley 3. Slot 6 alone decides when the row is cleared.
+    ''' Same steps as volley 3. Each slot is cleared on its own.
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_6()
         Dim i0, i1 As Integer
@@ -290,8 +289,8 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(i0, i1)))
                 End If
-                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, 6) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, 6) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) >= B1280 + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_dx(i0, i1) = 0
