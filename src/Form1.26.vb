@@ -8,8 +8,8 @@ Partial Public Class Form1
     'CoinItem
 
     ''' <summary>
-    ''' Moves every active bullet of each enemy's seven-slot volley, clears a row once its last slot
-    ''' leaves the field, and flags a hit on the player.
+    ''' Moves every active bullet of each enemy's seven-slot volley, clears each slot once it leaves
+    ''' the field, and flags a hit on the player.
     ''' </summary>
     Public Sub MoveTeki1_1_L_Val1_8_b_1_1_7()
 
@@ -22,12 +22,10 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_7_dy(I0, I1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_7_dr(I0, I1)))
                 End If
 
-                ' Bounds are read from slot 6 for every slot, so all seven bullets of a row are
-                ' cleared together. Slot 6 clears on the frame it leaves, and slots 0 to 5 clear
-                ' on the next frame because they are tested before slot 6 moves. The parked -5550
-                ' lies past -30, so the row keeps being cleared while slot 6 stays parked.
-                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, 6) >= B1280 + 30 Or _
-                   ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, 6) >= B720 + 60 Then
+                ' Bounds are read from each slot itself, so a bullet is cleared on the frame it
+                ' leaves.
+                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) >= B1280 + 30 Or _
+                   ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_dx(I0, I1) = 0
@@ -127,10 +125,10 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_8_dy(I0, I1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_8_dr(I0, I1)))
                 End If
 
-                ' As in the first volley, slot 6 alone decides when the whole row is cleared, and
-                ' a parked slot 6 keeps the row cleared.
-                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, 6) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, 6) >= B1280 + 30 Or _
-                   ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, 6) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, 6) >= B720 + 60 Then
+                ' As in the first volley, each slot is cleared by its own bounds once it leaves
+                ' the field.
+                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) >= B1280 + 30 Or _
+                   ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) >= B720 + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_dx(I0, I1) = 0
@@ -317,8 +315,8 @@ Partial Public Class Form1
                     ch_CoinItem1_1_Active2(I0, I1) = 1 '獲得アイテム処理
                 End If
 
-                ' Coin slots are freed only by this test on y, while items are freed by their x.
-                If ch_CoinItem1_1_y(I0, I1) <= -100 Then
+                ' Coin slots are freed once x or y reaches -100.
+                If ch_CoinItem1_1_x(I0, I1) <= -100 Or ch_CoinItem1_1_y(I0, I1) <= -100 Then
                     ch_CoinItem1_1_x(I0, I1) = -5550
                     ch_CoinItem1_1_y(I0, I1) = 5550
                     ch_CoinItem1_1_dx(I0, I1) = 0
