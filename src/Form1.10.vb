@@ -136,9 +136,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt1d_1_1_1()
         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_St += 1
-        ' St is incremented before these tests, so this branch runs only when St was -1 on entry.
-        ' After the reset below, the next call sees 1.
-        If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_St = 0) Then
+        ' St is incremented before these tests, so this branch runs at 50, on the call that resets
+        ' St. After the reset below, the next call sees 1.
+        If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_St = 50) Then
             PutJiki1_1_Op1_1_Val1nt1d_1_1_1(0)
         End If
         If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_St = 7) Then
@@ -280,7 +280,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt1d5w_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St += 1
-        If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St = 20) Then
             PutJiki1_1_Op1_1_Val1nt1d5w_1_1_0(0)
         End If
         If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St = 1) Then
@@ -299,8 +299,7 @@ Partial Public Class Form1
             PutJiki1_1_Op1_1_Val1nt1d5w_1_1_0(5)
         End If
 
-        ' Resetting at 20 makes the cycle 20 calls long. The St = 0 branch runs only if St was -1
-        ' on entry.
+        ' Resetting at 20 makes the cycle 20 calls long, and slot 0 fires on the call that resets.
         If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St >= 20) Then
             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_St = 0
         End If

@@ -38,7 +38,7 @@ Partial Public Class Form1
     Public Sub SetJiki1_1_Op1_1_Val1nt2d5w_1_1_0()
         '-Val1nt2d5w1st-----------------
         ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_St += 1
-        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_St = 20 Then
             PutJiki1_1_Op1_1_Val1nt2d5w_1_1_0(0)
         End If
 
@@ -174,7 +174,7 @@ Partial Public Class Form1
         ' The timing is the same as the first stream, with a 20-call cycle and slots 1 to 5 fired
         ' on consecutive calls.
         ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_St += 1
-        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_St = 20 Then
             PutJiki1_1_Op1_1_Val1nt2d5w_1_1_1(0)
         End If
 
@@ -282,7 +282,7 @@ Partial Public Class Form1
     End Sub
     Public Sub SetJiki1_1_Op1_1_Val1nt3d_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_St += 1
-        If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt3d_1_1_0(0)
         End If
 

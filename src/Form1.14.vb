@@ -25,9 +25,9 @@ Partial Public Class Form1
         '5方向、3ウエイト、5Ｐ
         '自機,オプション１、発射タイプ3、ウエイト3、Pタイプ5、ローテーション1、パターン1
         ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_St = ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_St + 1
-        ' St is incremented before these tests. So the St = 0 branch runs only when St was -1 on
-        ' entry; after the wrap below, the next call sees 1.
-        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_St = 0 Then
+        ' St is incremented before these tests, so slot 0 fires at 20, on the call that wraps;
+        ' after the wrap below, the next call sees 1.
+        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_St = 20 Then
             PutJiki1_1_Op1_1_Val1nt3d5w_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_St = 1 Then
@@ -171,11 +171,11 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Slots 1 to 5 fire on St 7, 14, 21, 28 and 35. The counter wraps at 50, so one cycle is 50
-    ''' calls. Slot 0 fires only if St was -1 on entry.
+    ''' calls. Slot 0 fires at 50, on the call that wraps.
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt4d_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_St = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_St + 1
-        If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt4d_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_St = 7 Then
@@ -289,7 +289,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt4d_1_1_1()
         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_St = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_St + 1
-        If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt4d_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_St = 7 Then

@@ -219,8 +219,8 @@ Partial Public Class Form1
         ' St is incremented before the checks. A counter reset to 0 reaches 1 on the next call, so
         ' the cycle repeats every 50 calls with rings 1 to 6 launched on calls 1 to 6.
         ch_Jiki1_1_Val36e_1_1_St = ch_Jiki1_1_Val36e_1_1_St + 1
-        ' Ring 0 is launched only when St enters this call at -1.
-        If (ch_Jiki1_1_Val36e_1_1_St = 0) Then
+        ' Ring 0 is launched at 50, on the call that resets St.
+        If (ch_Jiki1_1_Val36e_1_1_St = 50) Then
             Call PutJiki1_1Val36e_1_1(0)
         End If
         If (ch_Jiki1_1_Val36e_1_1_St = 1) Then
@@ -320,7 +320,7 @@ Partial Public Class Form1
         ' Rows are launched in groups of seven on St 1-6, 10-16, 20-26, 30-36 and 40-46, with
         ' three idle calls between groups. Rows 1 to 34 match the range of MoveJiki1_1Val9n_1_1.
         ch_Jiki1_1_Val9n_1_1_St = ch_Jiki1_1_Val9n_1_1_St + 1
-        If (ch_Jiki1_1_Val9n_1_1_St = 0) Then
+        If (ch_Jiki1_1_Val9n_1_1_St = 50) Then
             Call PutJiki1_1Val9n_1_1(0)
         End If
         If (ch_Jiki1_1_Val9n_1_1_St = 1) Then
@@ -498,7 +498,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5n_1_1_0()
         ch_Jiki1_1_Op1_1_Val5n_1_1_0_St = ch_Jiki1_1_Op1_1_Val5n_1_1_0_St + 1
-        If ch_Jiki1_1_Op1_1_Val5n_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5n_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val5n_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5n_1_1_0_St = 1 Then
@@ -670,7 +670,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5n_1_1_1()
         ch_Jiki1_1_Op1_1_Val5n_1_1_1_St = ch_Jiki1_1_Op1_1_Val5n_1_1_1_St + 1
-        If ch_Jiki1_1_Op1_1_Val5n_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5n_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val5n_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5n_1_1_1_St = 1 Then
@@ -844,7 +844,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5nh_1_1_0()
         ch_Jiki1_1_Op1_1_Val5nh_1_1_0_St = ch_Jiki1_1_Op1_1_Val5nh_1_1_0_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nh_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nh_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val5nh_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nh_1_1_0_St = 1 Then
@@ -1036,7 +1036,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5nh_1_1_1()
         ch_Jiki1_1_Op1_1_Val5nh_1_1_1_St = ch_Jiki1_1_Op1_1_Val5nh_1_1_1_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nh_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nh_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val5nh_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nh_1_1_1_St = 1 Then
@@ -1228,7 +1228,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5nt_1_1_0()
         ch_Jiki1_1_Op1_1_Val5nt_1_1_0_St = ch_Jiki1_1_Op1_1_Val5nt_1_1_0_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nt_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nt_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val5nt_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nt_1_1_0_St = 1 Then

@@ -92,7 +92,7 @@ Partial Public Class Form1
         ' with idle calls between bursts. Each slot maps to one count, so it is refired at most
         ' once per cycle.
         ch_Jiki1_1_Op1_1_Val5nt_1_1_1_St = ch_Jiki1_1_Op1_1_Val5nt_1_1_1_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nt_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nt_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val5nt_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nt_1_1_1_St = 1 Then
@@ -271,7 +271,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5nth_1_1_0()
         ch_Jiki1_1_Op1_1_Val5nth_1_1_0_St = ch_Jiki1_1_Op1_1_Val5nth_1_1_0_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nth_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val5nth_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nth_1_1_0_St = 1 Then
@@ -475,7 +475,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val5nth_1_1_1()
         ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St + 1
-        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 50 Then
             PutJiki1_1_Op1_1_Val5nth_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_St = 1 Then

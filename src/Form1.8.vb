@@ -39,7 +39,7 @@ Partial Public Class Form1
     Public Sub SetJiki1_1_Op1_1_Val1nt_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt_1_1_0_St = ch_Jiki1_1_Op1_1_Val1nt_1_1_0_St + 1
 
-        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_0_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_0_St = 50) Then
             PutJiki1_1_Op1_1_Val1nt_1_1_0(0)
         End If
 
@@ -263,7 +263,7 @@ Partial Public Class Form1
     Public Sub SetJiki1_1_Op1_1_Val1nt_1_1_1()
         ch_Jiki1_1_Op1_1_Val1nt_1_1_1_St = ch_Jiki1_1_Op1_1_Val1nt_1_1_1_St + 1
 
-        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_1_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_1_St = 50) Then
             PutJiki1_1_Op1_1_Val1nt_1_1_1(0)
         End If
 
@@ -485,7 +485,7 @@ Partial Public Class Form1
     Public Sub SetJiki1_1_Op1_1_Val1nt_1_1_2()
         ch_Jiki1_1_Op1_1_Val1nt_1_1_2_St = ch_Jiki1_1_Op1_1_Val1nt_1_1_2_St + 1
 
-        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_2_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_2_St = 50) Then
             PutJiki1_1_Op1_1_Val1nt_1_1_2(0)
         End If
 
@@ -705,13 +705,13 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Called once per tick. It releases slot 1 on step 1, slot 2 on step 2, and so on through slot
-    ''' 34 on step 34. Steps 35 to 49 release nothing, and step 50 restarts the count, so each wave
-    ''' lasts 50 calls.
+    ''' 34 on step 34. Steps 35 to 49 release nothing, and step 50 releases slot 0 and restarts the
+    ''' count, so each wave lasts 50 calls.
     ''' </summary>
     Public Sub SetJiki1_1_Op1_1_Val1nt_1_1_3()
         ch_Jiki1_1_Op1_1_Val1nt_1_1_3_St = ch_Jiki1_1_Op1_1_Val1nt_1_1_3_St + 1
 
-        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_3_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1nt_1_1_3_St = 50) Then
             PutJiki1_1_Op1_1_Val1nt_1_1_3(0)
         End If
 
@@ -980,7 +980,7 @@ Partial Public Class Form1
         ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_St = ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_St + 1
 
 
-        If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_St = 50) Then
             PutJiki1_1_Op1_1_Val1ntd_1_1_0(0)
         End If
 
@@ -1104,7 +1104,7 @@ Partial Public Class Form1
         ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_St = ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_St + 1
 
 
-        If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_St = 0) Then
+        If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_St = 50) Then
             PutJiki1_1_Op1_1_Val1ntd_1_1_1(0)
         End If
 

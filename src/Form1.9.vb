@@ -109,9 +109,8 @@ Partial Public Class Form1
     ''' </summary>
     Sub SetJiki1_1_Op1_1_Val1ntd5w_1_1_0()
         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_St += 1
-        ' The counter is raised before this test, so row 0 fires here only when St was -1 on
-        ' entry.
-        If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_St = 0 Then
+        ' The counter is raised before this test, so row 0 fires at 100, on the call that wraps.
+        If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_St = 100 Then
             PutJiki1_1_Op1_1_Val1ntd5w_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_St = 2 * 7 Then
@@ -226,7 +225,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub SetJiki1_1_Op1_1_Val1ntd5w_1_1_1()
         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_St += 1
-        If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_St = 100 Then
             PutJiki1_1_Op1_1_Val1ntd5w_1_1_1(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_St = 2 * 7 Then
@@ -331,7 +330,7 @@ Partial Public Class Form1
     ''' </summary>
     Sub SetJiki1_1_Op1_1_Val1nt1d_1_1_0()
         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_St += 1
-        If ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_St = 0 Then
+        If ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_St = 50 Then
             PutJiki1_1_Op1_1_Val1nt1d_1_1_0(0)
         End If
         If ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_St = 7 Then
