@@ -219,6 +219,14 @@ Public Class GameTests
                 g.Tick()
                 Assert.True(CInt(g.F("m_GameTime")) < 700)
             End While
+
+            ' A coin the ship picks up frees its slot once the pickup has played.
+            Dim coinX As Integer(,) = g.F("ch_CoinItem1_1_x"), coinY As Integer(,) = g.F("ch_CoinItem1_1_y")
+            Dim coinDx As Integer(,) = g.F("ch_CoinItem1_1_dx"), coinDy As Integer(,) = g.F("ch_CoinItem1_1_dy")
+            coinX(101, 0) = CInt(g.F("ch_Jiki1_1_Px")) + 10 : coinY(101, 0) = g.F("ch_Jiki1_1_Py")
+            coinDx(101, 0) = 0 : coinDy(101, 0) = 0
+            g.Tick(25)
+            Assert.Equal(0, g.F("ch_CoinItem1_1_Active")(101, 0))
         End Using
     End Sub
 

@@ -89,6 +89,38 @@ Public Class RuleTests
             Assert.Equal(rowsAt9, g.Count(family & "0_active") \ columns)
             g.Tick()
             Assert.Equal(rowsAt10, g.Count(family & "0_active") \ columns)
+            ' Row 0 launches on the 50th frame, the one that wraps the counter.
+            g.Tick(39)
+            Assert.Equal(0, g.F(family & "0_active")(0, 0))
+            g.Tick()
+            Assert.Equal(1, g.F(family & "0_active")(0, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnEnemysBulletsAreParkedOneByOneAndItsNextVolleyFlies()
+        Using g As New Game()
+            g.TickTo(201)
+            Dim px As Integer() = g.F("ch_Teki1_1_Px"), py As Integer() = g.F("ch_Teki1_1_Py")
+            Dim active As Integer(,) = g.F("ch_Teki1_1_E_Val1_1_0_active")
+            px(100) = 700 : py(100) = 100
+            g.Form.PutTeki1_1_E_Val1_1_0(100, 0)
+            g.Tick(5)
+            g.Form.PutTeki1_1_E_Val1_1_0(100, 6)
+            ' Bullet 0 leaves first and is parked while bullet 6 still flies.
+            While active(100, 0) = 1
+                g.Tick()
+                Assert.True(CInt(g.F("m_GameTime")) < 260)
+            End While
+            Assert.Equal(1, active(100, 6))
+            While active(100, 6) = 1
+                g.Tick()
+                Assert.True(CInt(g.F("m_GameTime")) < 260)
+            End While
+            g.Form.PutTeki1_1_E_Val1_1_0(100, 0)
+            px(100) = 2550
+            g.Tick()
+            Assert.Equal(1, active(100, 0))
         End Using
     End Sub
 
