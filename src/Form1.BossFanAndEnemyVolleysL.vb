@@ -34,7 +34,7 @@ Partial Public Class Form1
                 End If
                 ' This runs on inactive slots too. A parked slot stays at or below -30, so it is
                 ' parked again every frame with no effect.
-                If (ch_Teki1_1_Val36_B_1_2_1_x(i, j) <= -30) Or (ch_Teki1_1_Val36_B_1_2_1_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_Val36_B_1_2_1_y(i, j) <= -30) Or (ch_Teki1_1_Val36_B_1_2_1_y(i, j) >= B720 + 30) Then
+                If (ch_Teki1_1_Val36_B_1_2_1_x(i, j) <= -30) Or (ch_Teki1_1_Val36_B_1_2_1_x(i, j) >= ScreenWidth + 30) Or (ch_Teki1_1_Val36_B_1_2_1_y(i, j) <= -30) Or (ch_Teki1_1_Val36_B_1_2_1_y(i, j) >= ScreenHeight + 30) Then
                     ' The parked x is negative, so the x > 0 gate below skips cleared bullets.
                     ch_Teki1_1_Val36_B_1_2_1_x(i, j) = -2550
                     ch_Teki1_1_Val36_B_1_2_1_y(i, j) = -3550
@@ -136,7 +136,7 @@ Partial Public Class Form1
                 End If
                 ' The exit test reads slot j itself, so each slot of an enemy is cleared once it
                 ' is more than 30 px outside horizontally or 60 px outside vertically.
-                If (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) >= B720 + 60) Then
+                If (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) >= ScreenWidth + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) >= ScreenHeight + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_0_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_0_dx(i, j) = 0
@@ -216,7 +216,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_1_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_1_dr(i, j)))
                 End If
-                If (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) >= B720 + 60) Then
+                If (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) >= ScreenWidth + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) >= ScreenHeight + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_1_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_1_dx(i, j) = 0
@@ -292,7 +292,7 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dx(i, j) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(i, j)))
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) = ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) + CInt(ch_Teki1_1_L_Val1_8_b_1_1_2_dy(i, j) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_2_dr(i, j)))
                 End If
-                If (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) >= B1280 + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) >= B720 + 60) Then
+                If (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) <= -30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) >= ScreenWidth + 30) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) <= -60) Or (ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) >= ScreenHeight + 60) Then
                     ch_Teki1_1_L_Val1_8_b_1_1_2_x(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_y(i, j) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_2_dx(i, j) = 0

@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Draws the whole scene, back to front, onto one B1280 x B720 bitmap and shows it in
+    ''' Draws the whole scene, back to front, onto one ScreenWidth x ScreenHeight bitmap and shows it in
     ''' picOnScreen1, whose StretchImage mode scales it to the box size that the click handler
     ''' sets. The sprite boxes filled by Form1_Load stay hidden and only lend their images. Each
     ''' sprite is drawn with its top-left corner at its Px, Py (x, y).
@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' The lasers' acnt, the beam length that their hit tests read, grows here too.
     ''' </summary>
     Private Sub DisplayImage()
-        Dim bmp As New Bitmap(B1280, B720)
+        Dim bmp As New Bitmap(ScreenWidth, ScreenHeight)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim i, j As Integer
         Dim pic As PictureBox
@@ -27,16 +27,16 @@ Partial Public Class Form1
         Call DisplayImage_Layer(g, picBack1_0, ch_Back1_0_Px, ch_Back1_0_Py)
         Call DisplayImage_Layer(g, picBack1_0_Ob1_1, ch_Back1_0_Px + 600, ch_Back1_0_Py + 150)
         Call DisplayImage_Layer(g, pic, ch_Back1_1_Px, ch_Back1_1_Py)
-        Call DisplayImage_Layer(g, picBack1_1_Ob1_1, ch_Back1_1_Px + 200, ch_Back1_1_Py + B720 - 260)
+        Call DisplayImage_Layer(g, picBack1_1_Ob1_1, ch_Back1_1_Px + 200, ch_Back1_1_Py + ScreenHeight - 260)
         Call DisplayImage_Layer(g, picBack1_2, ch_Back1_2_Px, ch_Back1_2_Py)
         ' The patterns tile the top and bottom edges of the nearest layer, alternating 1 and 2.
-        For i = 0 To B1280 - 1 Step picBack1_2_Ptn1_1.Image.Width
+        For i = 0 To ScreenWidth - 1 Step picBack1_2_Ptn1_1.Image.Width
             If (i \ picBack1_2_Ptn1_1.Image.Width) Mod 2 = 0 Then
                 Call DisplayImage_Layer(g, picBack1_2_Ptn1_1, ch_Back1_2_Px + i, ch_Back1_2_Py)
-                Call DisplayImage_Layer(g, picBack1_2_Ptn2_1, ch_Back1_2_Px + i, ch_Back1_2_Py + B720 - picBack1_2_Ptn2_1.Image.Height)
+                Call DisplayImage_Layer(g, picBack1_2_Ptn2_1, ch_Back1_2_Px + i, ch_Back1_2_Py + ScreenHeight - picBack1_2_Ptn2_1.Image.Height)
             Else
                 Call DisplayImage_Layer(g, picBack1_2_Ptn1_2, ch_Back1_2_Px + i, ch_Back1_2_Py)
-                Call DisplayImage_Layer(g, picBack1_2_Ptn2_2, ch_Back1_2_Px + i, ch_Back1_2_Py + B720 - picBack1_2_Ptn2_2.Image.Height)
+                Call DisplayImage_Layer(g, picBack1_2_Ptn2_2, ch_Back1_2_Px + i, ch_Back1_2_Py + ScreenHeight - picBack1_2_Ptn2_2.Image.Height)
             End If
         Next
 
@@ -139,15 +139,15 @@ Partial Public Class Form1
         ' The lasers grow 40 a frame, the main shot's speed, from Px until Px + acnt reaches the
         ' screen's right edge, and are drawn over that span.
         If ch_Jiki1_1_J_Laser1_1_Active = 1 Then
-            ch_Jiki1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_J_Laser1_1_Px))
+            ch_Jiki1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_J_Laser1_1_acnt + 40, Math.Max(0, ScreenWidth - ch_Jiki1_1_J_Laser1_1_Px))
             Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_J_Laser1_1_Px, ch_Jiki1_1_J_Laser1_1_Py, ch_Jiki1_1_J_Laser1_1_acnt)
         End If
         If ch_Jiki1_1_Op1_1_0_J_Laser1_1_Active = 1 Then
-            ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px))
+            ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt + 40, Math.Max(0, ScreenWidth - ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px))
             Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py, ch_Jiki1_1_Op1_1_0_J_Laser1_1_acnt)
         End If
         If ch_Jiki1_1_Op1_1_1_J_Laser1_1_Active = 1 Then
-            ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt + 40, Math.Max(0, B1280 - ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px))
+            ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt = Math.Min(ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt + 40, Math.Max(0, ScreenWidth - ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px))
             Call DisplayImage_Put(g, picJ_Laser1_4, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px, ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py, ch_Jiki1_1_Op1_1_1_J_Laser1_1_acnt)
         End If
 
@@ -205,7 +205,7 @@ Partial Public Class Form1
             If ch_Teki1_1_BonBon(i) = 1 Then
                 If ch_Teki1_1_BonBon_Cnt(i) >= 20 Then
                     ch_Teki1_1_Px(i) = 2550
-                    ch_Teki1_1_Py(i) = (B720 - 30) / 2
+                    ch_Teki1_1_Py(i) = (ScreenHeight - 30) / 2
                     ch_Teki1_1_Active(i) = 0
                     ch_Teki1_1_BonBon(i) = 0
                     ch_Teki1_1_BonBon_Cnt(i) = 0
@@ -221,8 +221,8 @@ Partial Public Class Form1
             For j = 0 To ch_Teki1_1_M_Val1_1_0_MAX
                 If ch_Teki1_1_M_Val1_1_0_bonbon(i, j) = 1 Then
                     If ch_Teki1_1_M_Val1_1_0_bonbon_cnt(i, j) >= 20 Then
-                        ch_Teki1_1_M_Val1_1_0_x(i, j) = B1280 + 2550
-                        ch_Teki1_1_M_Val1_1_0_y(i, j) = (B720 - 10) / 2
+                        ch_Teki1_1_M_Val1_1_0_x(i, j) = ScreenWidth + 2550
+                        ch_Teki1_1_M_Val1_1_0_y(i, j) = (ScreenHeight - 10) / 2
                         ch_Teki1_1_M_Val1_1_0_dx(i, j) = 0
                         ch_Teki1_1_M_Val1_1_0_dy(i, j) = 0
                         ch_Teki1_1_M_Val1_1_0_active(i, j) = 0
@@ -250,26 +250,26 @@ Partial Public Class Form1
         If m_Back_No = 1 And m_GameTime < 200 Then
             j = 40
             For Each pic In New PictureBox() {picTitle01, picTitle02, picTitle03, picTitle04, picTitle05, picTitle06, picTitle07}
-                Call DisplayImage_Put(g, pic, (B1280 - pic.Image.Width) \ 2, j)
+                Call DisplayImage_Put(g, pic, (ScreenWidth - pic.Image.Width) \ 2, j)
                 j = j + pic.Image.Height + 12
             Next
         End If
         If ch_Jiki1_1_Bk1_1_Active = 1 Then
-            Call DisplayImage_Put(g, picStart1_1, (B1280 - picStart1_1.Image.Width) \ 2, (B720 - picStart1_1.Image.Height) \ 2)
+            Call DisplayImage_Put(g, picStart1_1, (ScreenWidth - picStart1_1.Image.Width) \ 2, (ScreenHeight - picStart1_1.Image.Height) \ 2)
         End If
-        If ch_Teki1_1_Active(55) = 1 And ch_Teki1_1_Px(55) >= B1280 Then
-            Call DisplayImage_Put(g, picWarning1_1, (B1280 - picWarning1_1.Image.Width) \ 2, (B720 - picWarning1_1.Image.Height) \ 2)
+        If ch_Teki1_1_Active(55) = 1 And ch_Teki1_1_Px(55) >= ScreenWidth Then
+            Call DisplayImage_Put(g, picWarning1_1, (ScreenWidth - picWarning1_1.Image.Width) \ 2, (ScreenHeight - picWarning1_1.Image.Height) \ 2)
         End If
         ' Slot 55 can only be destroyed from 1970 on, so from then an inactive slot 55 means the
         ' boss of this stage is gone.
         If m_GameTime >= 1970 And ch_Teki1_1_Active(55) = 0 Then
-            Call DisplayImage_Put(g, picClear1_1, (B1280 - picClear1_1.Image.Width) \ 2, (B720 - picClear1_1.Image.Height) \ 2)
+            Call DisplayImage_Put(g, picClear1_1, (ScreenWidth - picClear1_1.Image.Width) \ 2, (ScreenHeight - picClear1_1.Image.Height) \ 2)
         End If
 
         'スコア
         Using f As New Font(FontFamily.GenericSansSerif, 14, FontStyle.Bold)
             g.DrawString("SCORE " & m_Score.ToString("00000000"), f, Brushes.White, 16, 8)
-            g.DrawString("HI-SCORE " & m_HiScore.ToString("00000000"), f, Brushes.White, B1280 \ 2, 8)
+            g.DrawString("HI-SCORE " & m_HiScore.ToString("00000000"), f, Brushes.White, ScreenWidth \ 2, 8)
         End Using
 
         g.Dispose()
@@ -315,7 +315,7 @@ Partial Public Class Form1
                                  Optional ByVal w As Integer = -1, Optional ByVal h As Integer = -1)
         If w < 0 Then w = pic.Image.Width
         If h < 0 Then h = pic.Image.Height
-        If x + w < 0 Or x > B1280 Or y + h < 0 Or y > B720 Then Exit Sub
+        If x + w < 0 Or x > ScreenWidth Or y + h < 0 Or y > ScreenHeight Then Exit Sub
         g.DrawImage(pic.Image, x, y, w, h)
     End Sub
 
@@ -328,11 +328,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Draws a scrolling layer twice, at x and x + B1280, so that its wrap is seamless.
+    ''' Draws a scrolling layer twice, at x and x + ScreenWidth, so that its wrap is seamless.
     ''' </summary>
     Private Sub DisplayImage_Layer(ByVal g As Graphics, ByVal pic As PictureBox, ByVal x As Integer, ByVal y As Integer)
         Call DisplayImage_Put(g, pic, x, y)
-        Call DisplayImage_Put(g, pic, x + B1280, y)
+        Call DisplayImage_Put(g, pic, x + ScreenWidth, y)
     End Sub
 
     ''' <summary>

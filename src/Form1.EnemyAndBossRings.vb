@@ -47,9 +47,9 @@ Partial Public Class Form1
                 End If
                 ' This runs for inactive slots too. A parked slot at x = -2550 always meets x <=
                 ' -30, so it is reset again each frame and stays parked. Bullets are removed 30 px
-                ' past any edge of the B1280 by B720 field.
-                If ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) >= B1280 + 30 Or _
-                   ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) >= B720 + 30 Then
+                ' past any edge of the ScreenWidth by ScreenHeight field.
+                If ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or _
+                   ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_1_2_4_y(Kazu0, Kazu1) >= ScreenHeight + 30 Then
                     ' The bullet is parked far off the field with zero speed. The negative x also
                     ' keeps the slot out of the hit test below.
                     ch_Teki1_1_Val36_1_2_4_x(Kazu0, Kazu1) = -2550
@@ -122,8 +122,8 @@ Partial Public Class Form1
                 ' wider margin of 500 in x and 1000 in y. Slot 0 is checked first in each frame.
                 ' Once it is parked at -2550, every later slot of the same enemy is cleared in
                 ' that same frame.
-                If ch_Teki1_1_Val36e_1_1_x(Kazu0, 0) <= -530 Or ch_Teki1_1_Val36e_1_1_x(Kazu0, 0) >= B1280 + 30 + 500 Or _
-                    ch_Teki1_1_Val36e_1_1_y(Kazu0, 0) <= -1030 Or ch_Teki1_1_Val36e_1_1_y(Kazu0, 0) >= B720 + 30 + 1000 Then
+                If ch_Teki1_1_Val36e_1_1_x(Kazu0, 0) <= -530 Or ch_Teki1_1_Val36e_1_1_x(Kazu0, 0) >= ScreenWidth + 30 + 500 Or _
+                    ch_Teki1_1_Val36e_1_1_y(Kazu0, 0) <= -1030 Or ch_Teki1_1_Val36e_1_1_y(Kazu0, 0) >= ScreenHeight + 30 + 1000 Then
                     ch_Teki1_1_Val36e_1_1_x(Kazu0, Kazu1) = -2550
                     ch_Teki1_1_Val36e_1_1_y(Kazu0, Kazu1) = -3550
                     ch_Teki1_1_Val36e_1_1_dx(Kazu0, Kazu1) = 0
@@ -229,8 +229,8 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) = ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) + CInt(ch_Teki1_1_Val36_B_1_1_1_dy(Kazu0, Kazu1) * Math.Sin(0 + 10 * Kazu1 * Math.PI / 180))
                     End If
                 End If
-                If ch_Teki1_1_Val36_B_1_1_1_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_B_1_1_1_x(Kazu0, Kazu1) >= B1280 + 30 Or _
-                    ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_B_1_1_1_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_B_1_1_1_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or _
+                    ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) >= ScreenHeight + 30 Then
                     ch_Teki1_1_Val36_B_1_1_1_x(Kazu0, Kazu1) = -2550
                     ch_Teki1_1_Val36_B_1_1_1_y(Kazu0, Kazu1) = -3550
                     ch_Teki1_1_Val36_B_1_1_1_dx(Kazu0, Kazu1) = 0

@@ -83,7 +83,7 @@ Partial Public Class Form1
                     ' The right-hand limit here is the enemy's Px plus ch_Teki1_1_MAX, whereas
                     ' enemies 29 to 40 use Px plus 260.
                     If ch_Teki1_1_Bkf1_1_Px(ti1_1, i) <= -400 Or ch_Teki1_1_Bkf1_1_Px(ti1_1, i) >= ch_Teki1_1_Px(ti1_1) + ch_Teki1_1_MAX _
-                     Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) <= -200 Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) >= B720 + 200 Then
+                     Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) <= -200 Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) >= ScreenHeight + 200 Then
                         ch_Teki1_1_Bkf1_1_Active(ti1_1, i) = 0
                         ' The piece is parked far off-screen, and the next call re-arms it at PX,
                         ' PY.
@@ -97,7 +97,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Bkf1_1_Px(ti1_1, i) += ch_Teki1_1_Bkf1_1_Dx(ti1_1, i)
                     ch_Teki1_1_Bkf1_1_Py(ti1_1, i) += ch_Teki1_1_Bkf1_1_Dy(ti1_1, i)
                     If ch_Teki1_1_Bkf1_1_Px(ti1_1, i) <= -400 Or ch_Teki1_1_Bkf1_1_Px(ti1_1, i) >= ch_Teki1_1_Px(ti1_1) + 260 _
-                     Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) <= -200 Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) >= B720 + 200 Then
+                     Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) <= -200 Or ch_Teki1_1_Bkf1_1_Py(ti1_1, i) >= ScreenHeight + 200 Then
                         ch_Teki1_1_Bkf1_1_Active(ti1_1, i) = 0
                         ch_Teki1_1_Bkf1_1_Px(ti1_1, i) = -2550
                         ch_Teki1_1_Bkf1_1_Py(ti1_1, i) = -3550
@@ -145,9 +145,9 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_0_dy(ti1_1, i) * Math.Sin(Math.PI + ch_Teki1_1_E_Val1_1_0_dr(ti1_1, i)))
                 End If
                 ' Each slot's own position decides its clearing. A slot is parked when it is more
-                ' than 30 px outside the B1280 width or 60 px outside the B720 height.
-                If ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) >= B720 + 60 Then
+                ' than 30 px outside the ScreenWidth width or 60 px outside the ScreenHeight height.
+                If ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) >= ScreenWidth + 30 _
+                 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_0_y(ti1_1, i) >= ScreenHeight + 60 Then
                     ' Parking at -5550 keeps the bullet out of the hit test below, which needs x >
                     ' 0.
                     ch_Teki1_1_E_Val1_1_0_x(ti1_1, i) = -5550
@@ -235,8 +235,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_1_dx(ti1_1, i) * Math.Cos(2.9670597283903604 + ch_Teki1_1_E_Val1_1_1_dr(ti1_1, i)))
                     ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_1_dy(ti1_1, i) * Math.Sin(2.9670597283903604 + ch_Teki1_1_E_Val1_1_1_dr(ti1_1, i)))
                 End If
-                If ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) >= B720 + 60 Then
+                If ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) >= ScreenWidth + 30 _
+                 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) >= ScreenHeight + 60 Then
                     ch_Teki1_1_E_Val1_1_1_x(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_1_y(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_1_dx(ti1_1, i) = 0
@@ -312,8 +312,8 @@ Partial Public Class Form1
                     ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_2_dx(ti1_1, i) * Math.Cos(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(ti1_1, i)))
                     ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) += CInt(ch_Teki1_1_E_Val1_1_2_dy(ti1_1, i) * Math.Sin(3.316125578789226 + ch_Teki1_1_E_Val1_1_2_dr(ti1_1, i)))
                 End If
-                If ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) >= B1280 + 30 _
-                 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) >= B720 + 60 Then
+                If ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) <= -30 Or ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) >= ScreenWidth + 30 _
+                 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) <= -60 Or ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) >= ScreenHeight + 60 Then
                     ch_Teki1_1_E_Val1_1_2_x(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_2_y(ti1_1, i) = -5550
                     ch_Teki1_1_E_Val1_1_2_dx(ti1_1, i) = 0

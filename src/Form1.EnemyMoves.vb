@@ -90,52 +90,52 @@ Partial Public Class Form1
 
                         If m_Back_No = 3 Or m_Back_No = 5 Then
                             If ti1_1 = 0 Or ti1_1 = 2 Or ti1_1 = 4 Or ti1_1 = 6 Or ti1_1 = 8 Or ti1_1 = 10 Or ti1_1 = 12 Or ti1_1 = 14 Or ti1_1 = 16 Or ti1_1 = 18 Or ti1_1 = 20 Then
-                                If ch_Teki1_1_Py(ti1_1) >= ((B720 - 30) / 2 - 70) Then ch_Teki1_1_Dy(ti1_1) = -3
-                                If ch_Teki1_1_Py(ti1_1) <= ((B720 - 30) / 2 - 70 - 35) Then ch_Teki1_1_Dy(ti1_1) = 3
+                                If ch_Teki1_1_Py(ti1_1) >= ((ScreenHeight - 30) / 2 - 70) Then ch_Teki1_1_Dy(ti1_1) = -3
+                                If ch_Teki1_1_Py(ti1_1) <= ((ScreenHeight - 30) / 2 - 70 - 35) Then ch_Teki1_1_Dy(ti1_1) = 3
                             End If
                             If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Then
-                                If ch_Teki1_1_Py(ti1_1) <= ((B720 - 30) / 2 + 70) Then ch_Teki1_1_Dy(ti1_1) = 3
-                                If ch_Teki1_1_Py(ti1_1) >= ((B720 - 30) / 2 + 70 + 35) Then ch_Teki1_1_Dy(ti1_1) = -3
+                                If ch_Teki1_1_Py(ti1_1) <= ((ScreenHeight - 30) / 2 + 70) Then ch_Teki1_1_Dy(ti1_1) = 3
+                                If ch_Teki1_1_Py(ti1_1) >= ((ScreenHeight - 30) / 2 + 70 + 35) Then ch_Teki1_1_Dy(ti1_1) = -3
                             End If
                         End If
                     Else
                         ch_Teki1_1_Px(ti1_1) += ch_Teki1_1_Dx(ti1_1)
                         ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dy(ti1_1)
 
-                        ' Steering begins once the enemy is within 200 of B1280. The checks run in
+                        ' Steering begins once the enemy is within 200 of ScreenWidth. The checks run in
                         ' order each frame and the last one that matches wins, so the downward
                         ' fall set first is overridden once Py has passed a threshold.
-                        If ch_Teki1_1_Px(ti1_1) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(ti1_1) <= ScreenWidth - 200 Then
                             If ti1_1 = 0 Or ti1_1 = 2 Or ti1_1 = 4 Or ti1_1 = 6 Or ti1_1 = 8 Or ti1_1 = 10 Or ti1_1 = 12 Or ti1_1 = 14 Or ti1_1 = 16 Or ti1_1 = 18 Then
-                                If ch_Teki1_1_Px(ti1_1) <= B1280 - 200 Then
+                                If ch_Teki1_1_Px(ti1_1) <= ScreenWidth - 200 Then
                                     ch_Teki1_1_Dx(ti1_1) = 0
                                     ch_Teki1_1_Dy(ti1_1) = 16
                                 End If
                                 ' Here m_Back_No is -20, so 12 * m_Back_No adds 240. With c =
-                                ' (B720 - 30) / 2, the dive turns diagonal at Py >= c - 50 and
+                                ' (ScreenHeight - 30) / 2, the dive turns diagonal at Py >= c - 50 and
                                 ' level at Py >= c + 140.
-                                If ch_Teki1_1_Py(ti1_1) >= ((B720 - 30) / 2 - 290 - 12 * m_Back_No) Then
+                                If ch_Teki1_1_Py(ti1_1) >= ((ScreenHeight - 30) / 2 - 290 - 12 * m_Back_No) Then
                                     ch_Teki1_1_Dx(ti1_1) = -8
                                     ch_Teki1_1_Dy(ti1_1) = 16
                                 End If
-                                If ch_Teki1_1_Py(ti1_1) >= ((B720 - 30) / 2 - 100 - 12 * m_Back_No) Then
+                                If ch_Teki1_1_Py(ti1_1) >= ((ScreenHeight - 30) / 2 - 100 - 12 * m_Back_No) Then
                                     ch_Teki1_1_Dx(ti1_1) = -16
                                     ch_Teki1_1_Dy(ti1_1) = 0
                                 End If
                             End If
                             If ti1_1 = 1 Or ti1_1 = 3 Or ti1_1 = 5 Or ti1_1 = 7 Or ti1_1 = 9 Or ti1_1 = 11 Or ti1_1 = 13 Or ti1_1 = 15 Or ti1_1 = 17 Or ti1_1 = 19 Then
-                                If ch_Teki1_1_Px(ti1_1) <= B1280 - 200 Then
+                                If ch_Teki1_1_Px(ti1_1) <= ScreenWidth - 200 Then
                                     ch_Teki1_1_Dx(ti1_1) = 0
                                     ch_Teki1_1_Dy(ti1_1) = 16
                                 End If
                                 ' Mirrored thresholds for odd slots: with m_Back_No = -20 these
                                 ' are Py <= c + 50 for the diagonal climb and Py <= c - 140 for
                                 ' the level run.
-                                If ch_Teki1_1_Py(ti1_1) <= ((B720 - 30) / 2 + 290 + 12 * m_Back_No) Then
+                                If ch_Teki1_1_Py(ti1_1) <= ((ScreenHeight - 30) / 2 + 290 + 12 * m_Back_No) Then
                                     ch_Teki1_1_Dx(ti1_1) = -8
                                     ch_Teki1_1_Dy(ti1_1) = -16
                                 End If
-                                If ch_Teki1_1_Py(ti1_1) <= ((B720 - 30) / 2 + 100 + 12 * m_Back_No) Then
+                                If ch_Teki1_1_Py(ti1_1) <= ((ScreenHeight - 30) / 2 + 100 + 12 * m_Back_No) Then
                                     ch_Teki1_1_Dx(ti1_1) = -16
                                     ch_Teki1_1_Dy(ti1_1) = 0
                                 End If
@@ -451,10 +451,10 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(ti1_1) += ch_Teki1_1_Dx(ti1_1) / 2 * Math.Sin(1.5 * Math.PI + ch_Teki1_1_Mr1_1(ti1_1) * Math.PI / 180)
 
                             ' The clamp runs after all movement, so slot 55 never ends a frame
-                            ' left of B1280 - 280. With Dx below zero it holds that x while still
+                            ' left of ScreenWidth - 280. With Dx below zero it holds that x while still
                             ' moving in y.
-                            If ch_Teki1_1_Px(ti1_1) <= B1280 - 280 Then
-                                ch_Teki1_1_Px(ti1_1) = B1280 - 280
+                            If ch_Teki1_1_Px(ti1_1) <= ScreenWidth - 280 Then
+                                ch_Teki1_1_Px(ti1_1) = ScreenWidth - 280
                             End If
 
                         End If
@@ -557,13 +557,13 @@ Partial Public Class Form1
 
         ' This bounds check sits outside the Active test, so it also runs for inactive slots; a
         ' parked slot that is still out of bounds is re-parked each frame with the same values.
-        ' The margins are lopsided: 800 to the left, 2000 past B1280 on the right and 1500 above
+        ' The margins are lopsided: 800 to the left, 2000 past ScreenWidth on the right and 1500 above
         ' and below.
-        If ch_Teki1_1_Px(ti1_1) <= -800 Or ch_Teki1_1_Px(ti1_1) >= (B1280 + 2000) Or ch_Teki1_1_Py(ti1_1) <= -1500 Or ch_Teki1_1_Py(ti1_1) >= (B720 + 1500) Then
-            ' The parking point is x = 2550 at the vertical centre (B720 - 30) / 2. Active is
+        If ch_Teki1_1_Px(ti1_1) <= -800 Or ch_Teki1_1_Px(ti1_1) >= (ScreenWidth + 2000) Or ch_Teki1_1_Py(ti1_1) <= -1500 Or ch_Teki1_1_Py(ti1_1) >= (ScreenHeight + 1500) Then
+            ' The parking point is x = 2550 at the vertical centre (ScreenHeight - 30) / 2. Active is
             ' cleared, so the slot stops moving until it is set again.
             ch_Teki1_1_Px(ti1_1) = 2550
-            ch_Teki1_1_Py(ti1_1) = (B720 - 30) / 2
+            ch_Teki1_1_Py(ti1_1) = (ScreenHeight - 30) / 2
             ch_Teki1_1_Active(ti1_1) = 0
         End If
 

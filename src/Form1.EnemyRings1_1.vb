@@ -294,12 +294,12 @@ Partial Public Class Form1
 
                 End If
 
-                ' A 30-pixel margin past each edge of the B1280 by B720 area lets a bullet leave
+                ' A 30-pixel margin past each edge of the ScreenWidth by ScreenHeight area lets a bullet leave
                 ' view fully before it is retired.
                 If ch_Teki1_1_Val36_1_1_1_x(Kazu0, Kazu1) <= -30 Or _
-                                   ch_Teki1_1_Val36_1_1_1_x(Kazu0, Kazu1) >= B1280 + 30 Or _
+                                   ch_Teki1_1_Val36_1_1_1_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or _
                                    ch_Teki1_1_Val36_1_1_1_y(Kazu0, Kazu1) <= -30 Or _
-                                   ch_Teki1_1_Val36_1_1_1_y(Kazu0, Kazu1) >= B720 + 30 Then
+                                   ch_Teki1_1_Val36_1_1_1_y(Kazu0, Kazu1) >= ScreenHeight + 30 Then
 
                     ' Parking far on the negative side keeps the slot out of the x > 0 hit test.
                     ' The slot also matches this bounds test again every frame, so it stays
@@ -648,9 +648,9 @@ Partial Public Class Form1
 
                 ' Uses the same 30-pixel margin and parking as the first ring.
                 If ch_Teki1_1_Val36_1_1_2_x(Kazu0, Kazu1) <= -30 Or _
-                                   ch_Teki1_1_Val36_1_1_2_x(Kazu0, Kazu1) >= B1280 + 30 Or _
+                                   ch_Teki1_1_Val36_1_1_2_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or _
                                    ch_Teki1_1_Val36_1_1_2_y(Kazu0, Kazu1) <= -30 Or _
-                                   ch_Teki1_1_Val36_1_1_2_y(Kazu0, Kazu1) >= B720 + 30 Then
+                                   ch_Teki1_1_Val36_1_1_2_y(Kazu0, Kazu1) >= ScreenHeight + 30 Then
 
                     ch_Teki1_1_Val36_1_1_2_x(Kazu0, Kazu1) = -2550
                     ch_Teki1_1_Val36_1_1_2_y(Kazu0, Kazu1) = -3550

@@ -41,7 +41,7 @@ Partial Public Class Form1
                 End If
                 ' This also runs for inactive slots. A parked slot already lies past the bounds
                 ' and is reset to the same values every frame.
-                If ch_Teki1_1_Val36_1_1_3_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_3_x(T_No0, T_No1) >= B1280 + 30 Or ch_Teki1_1_Val36_1_1_3_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_3_y(T_No0, T_No1) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_1_1_3_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_3_x(T_No0, T_No1) >= ScreenWidth + 30 Or ch_Teki1_1_Val36_1_1_3_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_3_y(T_No0, T_No1) >= ScreenHeight + 30 Then
                     ' The parking point is far off-screen with negative x, which also keeps the x
                     ' > 0 test below from counting the slot as a hit.
                     ch_Teki1_1_Val36_1_1_3_x(T_No0, T_No1) = -2550
@@ -231,7 +231,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) = ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) + CInt(ch_Teki1_1_Val36_1_1_4_dy(T_No0, T_No1) * Math.Sin(0 + 10 * T_No1 * Math.PI / 180))
                     End If
                 End If
-                If ch_Teki1_1_Val36_1_1_4_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_4_x(T_No0, T_No1) >= B1280 + 30 Or ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_1_1_4_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_4_x(T_No0, T_No1) >= ScreenWidth + 30 Or ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) >= ScreenHeight + 30 Then
                     ch_Teki1_1_Val36_1_1_4_x(T_No0, T_No1) = -2550
                     ch_Teki1_1_Val36_1_1_4_y(T_No0, T_No1) = -3550
                     ch_Teki1_1_Val36_1_1_4_dx(T_No0, T_No1) = 0
@@ -405,7 +405,7 @@ Partial Public Class Form1
                         ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) = ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) + CInt(ch_Teki1_1_Val36_1_2_1_dy(T_No0, T_No1) * Math.Sin(Math.PI / 2 + 10 * T_No1 * Math.PI / 180))
                     End If
                 End If
-                If ch_Teki1_1_Val36_1_2_1_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_2_1_x(T_No0, T_No1) >= B1280 + 30 Or ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_1_2_1_x(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_2_1_x(T_No0, T_No1) >= ScreenWidth + 30 Or ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) <= -30 Or ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) >= ScreenHeight + 30 Then
                     ch_Teki1_1_Val36_1_2_1_x(T_No0, T_No1) = -2550
                     ch_Teki1_1_Val36_1_2_1_y(T_No0, T_No1) = -3550
                     ch_Teki1_1_Val36_1_2_1_dx(T_No0, T_No1) = 0

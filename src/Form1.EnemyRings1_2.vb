@@ -171,7 +171,7 @@ Partial Public Class Form1
                 ' The cull runs whether or not the slot is active. A culled bullet is parked at
                 ' (-2550, -3550), which fails this test again every tick and keeps it out of the x
                 ' > 0 hit test below.
-                If ch_Teki1_1_Val36_1_2_2_x(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_2_x(n, i) >= B1280 + 30 Or ch_Teki1_1_Val36_1_2_2_y(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_2_y(n, i) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_1_2_2_x(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_2_x(n, i) >= ScreenWidth + 30 Or ch_Teki1_1_Val36_1_2_2_y(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_2_y(n, i) >= ScreenHeight + 30 Then
                     ch_Teki1_1_Val36_1_2_2_x(n, i) = -2550
                     ch_Teki1_1_Val36_1_2_2_y(n, i) = -3550
                     ch_Teki1_1_Val36_1_2_2_dx(n, i) = 0
@@ -374,7 +374,7 @@ Partial Public Class Form1
 
                 ' Parked bullets keep failing this test each tick, and x > 0 below keeps them out
                 ' of the hit test.
-                If ch_Teki1_1_Val36_1_2_3_x(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_3_x(n, i) >= B1280 + 30 Or ch_Teki1_1_Val36_1_2_3_y(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_3_y(n, i) >= B720 + 30 Then
+                If ch_Teki1_1_Val36_1_2_3_x(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_3_x(n, i) >= ScreenWidth + 30 Or ch_Teki1_1_Val36_1_2_3_y(n, i) <= -30 Or ch_Teki1_1_Val36_1_2_3_y(n, i) >= ScreenHeight + 30 Then
                     ch_Teki1_1_Val36_1_2_3_x(n, i) = -2550
                     ch_Teki1_1_Val36_1_2_3_y(n, i) = -3550
                     ch_Teki1_1_Val36_1_2_3_dx(n, i) = 0

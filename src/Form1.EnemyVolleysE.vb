@@ -29,7 +29,7 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_3_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI / 1.125 + ch_Teki1_1_E_Val1_1_3_dr(Kazu0, Kazu1)))
 				End If
 				' Same rule as Val1_1_4: each slot is parked once it leaves the screen.
-				If ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) >= ScreenHeight + 60 Then
 					ch_Teki1_1_E_Val1_1_3_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_3_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_3_dx(Kazu0, Kazu1) = 0
@@ -149,7 +149,7 @@ Partial Public Class Form1
 				' Each slot is tested on its own, so a bullet is parked once it leaves the screen.
 				' Parking puts the slot at -5550, which passes this test again, so it stays parked
 				' until it is fired.
-				If ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) >= ScreenHeight + 60 Then
 					ch_Teki1_1_E_Val1_1_4_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_4_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_4_dx(Kazu0, Kazu1) = 0
@@ -252,7 +252,7 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_5_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI / 1.2 + ch_Teki1_1_E_Val1_1_5_dr(Kazu0, Kazu1)))
 				End If
 				' Each slot is parked on its own, as in Val1_1_4.
-				If ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) >= ScreenHeight + 60 Then
 					ch_Teki1_1_E_Val1_1_5_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_5_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_5_dx(Kazu0, Kazu1) = 0
@@ -349,7 +349,7 @@ Partial Public Class Form1
 					ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_E_Val1_1_6_dy(Kazu0, Kazu1) * System.Math.Sin(System.Math.PI * 7 / 6 + ch_Teki1_1_E_Val1_1_6_dr(Kazu0, Kazu1)))
 				End If
 				' Each slot is parked on its own, as in Val1_1_4.
-				If ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) >= B1280 + 30 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) >= B720 + 60 Then
+				If ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) <= -30 Or ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) >= ScreenWidth + 30 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) >= ScreenHeight + 60 Then
 					ch_Teki1_1_E_Val1_1_6_x(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_6_y(Kazu0, Kazu1) = -5550
 					ch_Teki1_1_E_Val1_1_6_dx(Kazu0, Kazu1) = 0

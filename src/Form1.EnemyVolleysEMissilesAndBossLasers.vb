@@ -18,9 +18,9 @@ Partial Public Class Form1
                 ' The bounds test reads bullet j itself, so each bullet of enemy i is cleared on
                 ' its own exit from the field.
                 If ch_Teki1_1_E_Val1_1_7_x(i, j) <= -30 Or
-                   ch_Teki1_1_E_Val1_1_7_x(i, j) >= B1280 + 30 Or
+                   ch_Teki1_1_E_Val1_1_7_x(i, j) >= ScreenWidth + 30 Or
                    ch_Teki1_1_E_Val1_1_7_y(i, j) <= -60 Or
-                   ch_Teki1_1_E_Val1_1_7_y(i, j) >= B720 + 60 Then
+                   ch_Teki1_1_E_Val1_1_7_y(i, j) >= ScreenHeight + 60 Then
                     ch_Teki1_1_E_Val1_1_7_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_7_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_7_dx(i, j) = 0
@@ -156,9 +156,9 @@ Partial Public Class Form1
         ' An idle laser is parked at -5550, past the -800 edge, so this test also re-runs Init on
         ' each call while the laser is inactive.
         If ch_Teki1_1_E55_B_Laser1_1_Px <= -800 Or
-            ch_Teki1_1_E55_B_Laser1_1_Px >= B1280 + 800 Or
+            ch_Teki1_1_E55_B_Laser1_1_Px >= ScreenWidth + 800 Or
             ch_Teki1_1_E55_B_Laser1_1_Py <= -200 Or
-            ch_Teki1_1_E55_B_Laser1_1_Py >= B720 + 200 Then
+            ch_Teki1_1_E55_B_Laser1_1_Py >= ScreenHeight + 200 Then
             Call InitTeki1_1_E55_B_Laser1_1()
         End If
         ' The laser spans x from Px - acnt to Px - 216 and is 40 high around Py. The ship is hit
@@ -206,9 +206,9 @@ Partial Public Class Form1
             ch_Teki1_1_E55_B_Laser1_2_Py = (ch_Teki1_1_Py(55) + 15 + 40)
         End If
         If ch_Teki1_1_E55_B_Laser1_2_Px <= -800 Or
-            ch_Teki1_1_E55_B_Laser1_2_Px >= B1280 + 800 Or
+            ch_Teki1_1_E55_B_Laser1_2_Px >= ScreenWidth + 800 Or
             ch_Teki1_1_E55_B_Laser1_2_Py <= -200 Or
-            ch_Teki1_1_E55_B_Laser1_2_Py >= B720 + 200 Then
+            ch_Teki1_1_E55_B_Laser1_2_Py >= ScreenHeight + 200 Then
             Call InitTeki1_1_E55_B_Laser1_2()
         End If
         If ch_Teki1_1_E55_B_Laser1_2_Px + 15 - 231 >= ch_Jiki1_1_Px + 60 And
@@ -252,9 +252,9 @@ Partial Public Class Form1
             ch_Teki1_1_E55_B_Laser1_3_Py = (ch_Teki1_1_Py(55) + 15 + 10)
         End If
         If ch_Teki1_1_E55_B_Laser1_3_Px <= -800 Or
-            ch_Teki1_1_E55_B_Laser1_3_Px >= B1280 + 800 Or
+            ch_Teki1_1_E55_B_Laser1_3_Px >= ScreenWidth + 800 Or
             ch_Teki1_1_E55_B_Laser1_3_Py <= -200 Or
-            ch_Teki1_1_E55_B_Laser1_3_Py >= B720 + 200 Then
+            ch_Teki1_1_E55_B_Laser1_3_Py >= ScreenHeight + 200 Then
             Call InitTeki1_1_E55_B_Laser1_3()
         End If
         If ch_Teki1_1_E55_B_Laser1_3_Px + 15 - 231 >= ch_Jiki1_1_Px + 60 And
@@ -267,11 +267,11 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_M_Val1_1_0()
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 6
-                ' Idle missiles wait at x B1280 + 2550 and y (B720 - 10) / 2, which is 355 when
-                ' B720 is 720. That x is past the B1280 + 30 edge, so the reset below repeats on
+                ' Idle missiles wait at x ScreenWidth + 2550 and y (ScreenHeight - 10) / 2, which is 355 when
+                ' ScreenHeight is 720. That x is past the ScreenWidth + 30 edge, so the reset below repeats on
                 ' every idle call.
-                ch_Teki1_1_M_Val1_1_0_x(i, j) = B1280 + 2550
-                ch_Teki1_1_M_Val1_1_0_y(i, j) = (B720 - 10) / 2
+                ch_Teki1_1_M_Val1_1_0_x(i, j) = ScreenWidth + 2550
+                ch_Teki1_1_M_Val1_1_0_y(i, j) = (ScreenHeight - 10) / 2
                 ch_Teki1_1_M_Val1_1_0_dx(i, j) = 0
                 ch_Teki1_1_M_Val1_1_0_dy(i, j) = 0
                 ch_Teki1_1_M_Val1_1_0_dr(i, j) = 0
@@ -364,11 +364,11 @@ Partial Public Class Form1
                 ' bullets. They return to the parking spot rather than -5550. The reset keeps drt,
                 ' and Put sets it back to 0.
                 If ch_Teki1_1_M_Val1_1_0_x(i, j) <= -13 * 10 Or
-                    ch_Teki1_1_M_Val1_1_0_x(i, j) >= B1280 + 30 Or
+                    ch_Teki1_1_M_Val1_1_0_x(i, j) >= ScreenWidth + 30 Or
                     ch_Teki1_1_M_Val1_1_0_y(i, j) <= -6 * 10 Or
-                    ch_Teki1_1_M_Val1_1_0_y(i, j) >= B720 + 60 Then
-                    ch_Teki1_1_M_Val1_1_0_x(i, j) = B1280 + 2550
-                    ch_Teki1_1_M_Val1_1_0_y(i, j) = (B720 - 10) / 2
+                    ch_Teki1_1_M_Val1_1_0_y(i, j) >= ScreenHeight + 60 Then
+                    ch_Teki1_1_M_Val1_1_0_x(i, j) = ScreenWidth + 2550
+                    ch_Teki1_1_M_Val1_1_0_y(i, j) = (ScreenHeight - 10) / 2
                     ch_Teki1_1_M_Val1_1_0_dx(i, j) = 0
                     ch_Teki1_1_M_Val1_1_0_dy(i, j) = 0
                     ch_Teki1_1_M_Val1_1_0_active(i, j) = 0
@@ -401,9 +401,9 @@ Partial Public Class Form1
                 End If
                 ' As in the other volley, each bullet is cleared on its own exit.
                 If ch_Teki1_1_E_Val1_1_8_x(i, j) <= -30 Or
-                   ch_Teki1_1_E_Val1_1_8_x(i, j) >= B1280 + 30 Or
+                   ch_Teki1_1_E_Val1_1_8_x(i, j) >= ScreenWidth + 30 Or
                    ch_Teki1_1_E_Val1_1_8_y(i, j) <= -60 Or
-                   ch_Teki1_1_E_Val1_1_8_y(i, j) >= B720 + 60 Then
+                   ch_Teki1_1_E_Val1_1_8_y(i, j) >= ScreenHeight + 60 Then
                     ch_Teki1_1_E_Val1_1_8_x(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_8_y(i, j) = -5550
                     ch_Teki1_1_E_Val1_1_8_dx(i, j) = 0

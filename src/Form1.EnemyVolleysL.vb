@@ -20,8 +20,8 @@ Partial Public Class Form1
                 ' The bounds test reads slot i1 itself, so each slot of a row is cleared once its
                 ' bullet is 30 px past either side or 60 px past the top or bottom. After Init, a
                 ' slot sits at 0,0, inside the bounds, so a fresh row is never cleared.
-                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) >= ScreenWidth + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_3_y(i0, i1) >= ScreenHeight + 60 Then
                     ' -5550 parks the bullet far off screen. The x > 0 test below then keeps a
                     ' parked bullet from hitting.
                     ch_Teki1_1_L_Val1_8_b_1_1_3_x(i0, i1) = -5550
@@ -123,8 +123,8 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_4_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_4_dr(i0, i1)))
                 End If
                 ' As in volley 3, each slot is cleared on its own.
-                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) >= ScreenWidth + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) >= ScreenHeight + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_4_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_4_dx(i0, i1) = 0
@@ -208,8 +208,8 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_5_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_5_dr(i0, i1)))
                 End If
-                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) >= ScreenWidth + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) >= ScreenHeight + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_5_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_5_dx(i0, i1) = 0
@@ -289,8 +289,8 @@ Partial Public Class Form1
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dx(i0, i1) * Math.Cos(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(i0, i1)))
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) += CInt(ch_Teki1_1_L_Val1_8_b_1_1_6_dy(i0, i1) * Math.Sin(ch_Teki1_1_L_Val1_8_b_1_1_6_dr(i0, i1)))
                 End If
-                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) >= B1280 + 30 Or _
-                ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) >= ScreenWidth + 30 Or _
+                ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) >= ScreenHeight + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_6_x(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_y(i0, i1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_6_dx(i0, i1) = 0

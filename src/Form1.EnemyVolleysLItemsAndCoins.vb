@@ -24,8 +24,8 @@ Partial Public Class Form1
 
                 ' Bounds are read from each slot itself, so a bullet is cleared on the frame it
                 ' leaves.
-                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) >= B1280 + 30 Or _
-                   ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) >= ScreenWidth + 30 Or _
+                   ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) >= ScreenHeight + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_7_x(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_y(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_7_dx(I0, I1) = 0
@@ -127,8 +127,8 @@ Partial Public Class Form1
 
                 ' As in the first volley, each slot is cleared by its own bounds once it leaves
                 ' the field.
-                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) >= B1280 + 30 Or _
-                   ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) >= B720 + 60 Then
+                If ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) <= -30 Or ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) >= ScreenWidth + 30 Or _
+                   ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) <= -60 Or ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) >= ScreenHeight + 60 Then
                     ch_Teki1_1_L_Val1_8_b_1_1_8_x(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_y(I0, I1) = -5550
                     ch_Teki1_1_L_Val1_8_b_1_1_8_dx(I0, I1) = 0

@@ -33,12 +33,12 @@ Partial Public Class Form1
     Dim WG1366 As Integer = 1366
     Dim HG768 As Integer = 768
     ''' <summary>
-    ''' B1280 holds 896 and B720 below holds 504, not the numbers in their names, and any code
-    ''' reading them gets 896 and 504. The pair is 16 x 56 by 9 x 56, an exact 16:9 ratio. The pair
-    ''' above is not exact: 768 x 16 / 9 = 1365.33, not 1366.
+    ''' ScreenWidth holds 896 and ScreenHeight below holds 504, the size of the play screen. The
+    ''' pair is 16 x 56 by 9 x 56, an exact 16:9 ratio. The pair above is not exact: 768 x 16 / 9 =
+    ''' 1365.33, not 1366.
     ''' </summary>
-    Dim B1280 As Integer = 896
-    Dim B720 As Integer = 504
+    Dim ScreenWidth As Integer = 896
+    Dim ScreenHeight As Integer = 504
 
     Dim igs1_1 As Integer = 0
     Dim igs_max1_1 As Integer = 0

@@ -35,11 +35,11 @@ Partial Public Class Form1
         End If
 
         ' Back0_1 is reset on every call, outside the condition. Its Y is centred using its
-        ' height: with B720 at 720, (720 - 100) / 2 = 310. "/" is floating division in VB, so an
+        ' height: with ScreenHeight at 720, (720 - 100) / 2 = 310. "/" is floating division in VB, so an
         ' odd difference such as 721 - 100 = 621 gives 310.5, which rounds to even if stored in an
         ' Integer.
         ch_Back0_1_Px = -300
-        ch_Back0_1_Py = (B720 - 100) / 2
+        ch_Back0_1_Py = (ScreenHeight - 100) / 2
         ch_Back0_1_Dx = 0
         ch_Back0_1_Dy = 0
         ch_Back0_1_Sxyt1_1 = 0
@@ -58,17 +58,17 @@ Partial Public Class Form1
 
             '====================
             ch_Jiki1_1_Bk1_1_Px = -50
-            ' Centres a 480-high backdrop vertically. With B720 at 720 this gives (720 - 480) / 2
+            ' Centres a 480-high backdrop vertically. With ScreenHeight at 720 this gives (720 - 480) / 2
             ' = 120.
-            ch_Jiki1_1_Bk1_1_Py = (B720 - 480) / 2
+            ch_Jiki1_1_Bk1_1_Py = (ScreenHeight - 480) / 2
             ch_Jiki1_1_Bk1_1_Dx = 0
             ch_Jiki1_1_Bk1_1_Dy = 0
             ch_Jiki1_1_Bk1_1_Active = 1
 
             ch_Jiki1_1_Px = -200
             ' Centres the 50-high ship vertically, and the X of -200 starts it left of the origin.
-            ' With B720 at 720 this gives Y = (720 - 50) / 2 = 335.
-            ch_Jiki1_1_Py = (B720 - 50) / 2
+            ' With ScreenHeight at 720 this gives Y = (720 - 50) / 2 = 335.
+            ch_Jiki1_1_Py = (ScreenHeight - 50) / 2
             ch_Jiki1_1_Dx = 0
             ch_Jiki1_1_Dy = 0
             ch_Jiki1_1_Sx1_1 = 0
@@ -834,9 +834,9 @@ Partial Public Class Form1
             ' Enemy slots are parked on the opposite side.
             ch_Teki1_1_Px(i1) = 2550
             ' Every enemy slot starts at X 2550 and vertical centre with Active 0, so no enemy is
-            ' live until something sets Active again. With B720 at 720 the 30-high sprite gets Y =
+            ' live until something sets Active again. With ScreenHeight at 720 the 30-high sprite gets Y =
             ' (720 - 30) / 2 = 345.
-            ch_Teki1_1_Py(i1) = (B720 - 30) / 2
+            ch_Teki1_1_Py(i1) = (ScreenHeight - 30) / 2
             ch_Teki1_1_Dx(i1) = 0
             ch_Teki1_1_Dy(i1) = 0
             ch_Teki1_1_BonBon(i1) = 0
@@ -882,7 +882,7 @@ Partial Public Class Form1
             ' inactive flag as their owner enemy.
             For i2 = 0 To 7
                 ch_Teki1_1_Bkf1_1_Px(i1, i2) = 2550
-                ch_Teki1_1_Bkf1_1_Py(i1, i2) = (B720 - 30) / 2
+                ch_Teki1_1_Bkf1_1_Py(i1, i2) = (ScreenHeight - 30) / 2
                 ch_Teki1_1_Bkf1_1_Dx(i1, i2) = 0
                 ch_Teki1_1_Bkf1_1_Dy(i1, i2) = 0
                 ch_Teki1_1_Bkf1_1_Active(i1, i2) = 0

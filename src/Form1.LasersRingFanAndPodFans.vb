@@ -44,7 +44,7 @@ Partial Public Class Form1
             ch_Jiki1_1_J_Laser1_1_Py = ch_Jiki1_1_Py + 0
 
 
-            If (ch_Jiki1_1_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_J_Laser1_1_Px >= B1280 + 800 Or ch_Jiki1_1_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_J_Laser1_1_Py >= B720 + 200) Then
+            If (ch_Jiki1_1_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_J_Laser1_1_Px >= ScreenWidth + 800 Or ch_Jiki1_1_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_J_Laser1_1_Py >= ScreenHeight + 200) Then
                 ' Init also clears Ft, so a laser that leaves the bounds stops relaunching until
                 ' Ft is set to 1 again.
                 Call InitJiki1_1_J_Laser1_1()
@@ -116,7 +116,7 @@ Partial Public Class Form1
             ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py = ch_Jiki1_1_Op1_1_Py(0) + 0
 
 
-            If (ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px >= B1280 + 800 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py >= B720 + 200) Then
+            If (ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Px >= ScreenWidth + 800 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_Op1_1_0_J_Laser1_1_Py >= ScreenHeight + 200) Then
                 Call InitJiki1_1_Op1_1_0_J_Laser1_1()
             End If
 
@@ -176,7 +176,7 @@ Partial Public Class Form1
             ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py = ch_Jiki1_1_Op1_1_Py(1) + 0
 
 
-            If (ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px >= B1280 + 800 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py >= B720 + 200) Then
+            If (ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px <= -800 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Px >= ScreenWidth + 800 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py <= -200 Or ch_Jiki1_1_Op1_1_1_J_Laser1_1_Py >= ScreenHeight + 200) Then
                 Call InitJiki1_1_Op1_1_1_J_Laser1_1()
             End If
 
@@ -262,7 +262,7 @@ Partial Public Class Form1
                     ' The bounds test looks only at pellet 36 of row i, so the whole row retires
                     ' together. Once pellet 36 is parked, its x of -2550 still passes the test, so
                     ' every other active pellet in the row is parked the next time it is visited.
-                    If (ch_Jiki1_1_Val36e_1_1_x(i, 36) <= -1630 Or ch_Jiki1_1_Val36e_1_1_x(i, 36) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Val36e_1_1_y(i, 36) <= -1630 Or ch_Jiki1_1_Val36e_1_1_y(i, 36) >= B720 + 30 + 1600) Then
+                    If (ch_Jiki1_1_Val36e_1_1_x(i, 36) <= -1630 Or ch_Jiki1_1_Val36e_1_1_x(i, 36) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Val36e_1_1_y(i, 36) <= -1630 Or ch_Jiki1_1_Val36e_1_1_y(i, 36) >= ScreenHeight + 30 + 1600) Then
                         ch_Jiki1_1_Val36e_1_1_x(i, k) = -2550
                         ch_Jiki1_1_Val36e_1_1_y(i, k) = -3550
                         ch_Jiki1_1_Val36e_1_1_dx(i, k) = 0
@@ -270,9 +270,9 @@ Partial Public Class Form1
                         ch_Jiki1_1_Val36e_1_1_active(i, k) = 0
                     End If
                     For j As Integer = 0 To ch_Teki1_1_MAX
-                        ' Enemies with Px beyond B1280 - 200 are skipped, so spread pellets cannot
+                        ' Enemies with Px beyond ScreenWidth - 200 are skipped, so spread pellets cannot
                         ' mark them.
-                        If (ch_Teki1_1_Px(j) <= B1280 - 200) Then
+                        If (ch_Teki1_1_Px(j) <= ScreenWidth - 200) Then
                             ' The test passes for an enemy that is still active or not yet marked.
                             ' A marked enemy whose Active is still 1 can be marked again.
                             If (ch_Teki1_1_Active(j) = 1 Or ch_Teki1_1_BonBon(j) = 0) Then
@@ -446,7 +446,7 @@ Partial Public Class Form1
 
                     ' Retiring the row hinges on pellet 4 alone. Once it is parked, its x of -2550
                     ' keeps the test true and the rest of the row follows.
-                    If (ch_Jiki1_1_Val9n_1_1_x(i, 4) <= -1630 Or ch_Jiki1_1_Val9n_1_1_x(i, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Val9n_1_1_y(i, 4) <= -1630 Or ch_Jiki1_1_Val9n_1_1_y(i, 4) >= B720 + 30 + 1600) Then
+                    If (ch_Jiki1_1_Val9n_1_1_x(i, 4) <= -1630 Or ch_Jiki1_1_Val9n_1_1_x(i, 4) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Val9n_1_1_y(i, 4) <= -1630 Or ch_Jiki1_1_Val9n_1_1_y(i, 4) >= ScreenHeight + 30 + 1600) Then
                         ch_Jiki1_1_Val9n_1_1_x(i, k) = -2550
                         ch_Jiki1_1_Val9n_1_1_y(i, k) = -3550
                         ch_Jiki1_1_Val9n_1_1_dx(i, k) = 0
@@ -454,7 +454,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Val9n_1_1_active(i, k) = 0
                     End If
                     For j As Integer = 0 To ch_Teki1_1_MAX
-                        If (ch_Teki1_1_Px(j) <= B1280 - 200) Then
+                        If (ch_Teki1_1_Px(j) <= ScreenWidth - 200) Then
                             If (ch_Teki1_1_Active(j) = 1 Or ch_Teki1_1_BonBon(j) = 0) Then
                                 If (10 <= ch_Jiki1_1_Val9n_1_1_x(i, k) - ch_Teki1_1_Px(j) And ch_Jiki1_1_Val9n_1_1_x(i, k) - ch_Teki1_1_Px(j) <= 30) Then
                                     If (10 <= ch_Jiki1_1_Val9n_1_1_y(i, k) - ch_Teki1_1_Py(j) And ch_Jiki1_1_Val9n_1_1_y(i, k) - ch_Teki1_1_Py(j) <= 30) Then
@@ -619,7 +619,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Op1_1_Val5n_1_1_0_active(m, t) = 1 Then
                     ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, t) = ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5n_1_1_0_dx(m, t) * Math.Cos(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, t) = ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5n_1_1_0_dy(m, t) * Math.Sin(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
-                    If ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, 5) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, 5) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, 5) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, 5) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5n_1_1_0_dx(m, t) = 0
@@ -628,7 +628,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5n_1_1_0_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5n_1_1_0_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
@@ -790,7 +790,7 @@ Partial Public Class Form1
                 If ch_Jiki1_1_Op1_1_Val5n_1_1_1_active(m, t) = 1 Then
                     ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, t) = ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5n_1_1_1_dx(m, t) * Math.Cos(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5n_1_1_1_dy(m, t) * Math.Sin(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
-                    If ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, 5) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, 5) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, 5) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, 5) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5n_1_1_1_dx(m, t) = 0
@@ -799,7 +799,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5n_1_1_1_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5n_1_1_1_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
@@ -982,7 +982,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) + ch_Jiki1_1_Op1_1_Val5nh_1_1_0_hcn(m, t)
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nh_1_1_0_dx(m, t) * Math.Cos(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nh_1_1_0_dy(m, t) * Math.Sin(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
-                    If ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, 5) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, 5) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, 5) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, 5) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_0_dx(m, t) = 0
@@ -991,7 +991,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nh_1_1_0_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nh_1_1_0_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
@@ -1174,7 +1174,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) + ch_Jiki1_1_Op1_1_Val5nh_1_1_1_hcn(m, t)
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nh_1_1_1_dx(m, t) * Math.Cos(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nh_1_1_1_dy(m, t) * Math.Sin(-10 * Math.PI / 180 + (4 * t * Math.PI / 180)))
-                    If ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, 5) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, 5) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, 5) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, 5) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, 5) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5nh_1_1_1_dx(m, t) = 0
@@ -1183,7 +1183,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nh_1_1_1_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nh_1_1_1_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then

@@ -107,7 +107,7 @@ Partial Public Class Form1
                         ' later shot compares against its current position. The limits are 1630
                         ' pixels beyond each edge, which lets the fast outer rows travel well off
                         ' screen.
-                        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_x(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_x(j0, 0, 0) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_y(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_y(j0, 0, 0) >= B720 + 30 + 1600 Then
+                        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_x(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_x(j0, 0, 0) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_y(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_y(j0, 0, 0) >= ScreenHeight + 30 + 1600 Then
                             ' Retired shots are parked far outside the area with zero speed. Put
                             ' only reuses a slot once active is back to 0.
                             ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_0_x(j0, j, j2) = -2550
@@ -119,8 +119,8 @@ Partial Public Class Form1
                         ' The loop runs to ch_Teki1_1_MAX inclusive, so every enemy array must
                         ' hold at least 111 elements.
                         For i3 As Integer = 0 To ch_Teki1_1_MAX
-                            ' Enemies are only tested once their Px is at most B1280 - 200.
-                            If ch_Teki1_1_Px(i3) <= B1280 - 200 Then
+                            ' Enemies are only tested once their Px is at most ScreenWidth - 200.
+                            If ch_Teki1_1_Px(i3) <= ScreenWidth - 200 Then
                                 If ch_Teki1_1_Active(i3) = 1 Or ch_Teki1_1_BonBon(i3) = 0 Then
                                     ' A hit needs the shot to be 10 to 30 pixels right of and
                                     ' below the enemy's Px/Py. The window is checked in x here and
@@ -229,7 +229,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, j, j2) += CInt(ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_dy(j0, j, j2) * (1 + j) * Sin(-0.3490658503988659 + 10 * j2 * PI / 180))
                         ' The wave is retired when its first shot leaves the area, with the same
                         ' 1630-pixel margins as the first stream.
-                        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, 0, 0) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, 0, 0) >= B720 + 30 + 1600 Then
+                        If ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, 0, 0) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, 0, 0) >= ScreenHeight + 30 + 1600 Then
                             ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, j, j2) = -2550
                             ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_y(j0, j, j2) = -3550
                             ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_dx(j0, j, j2) = 0
@@ -237,7 +237,7 @@ Partial Public Class Form1
                             ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_active(j0, j, j2) = 0
                         End If
                         For i3 As Integer = 0 To ch_Teki1_1_MAX
-                            If ch_Teki1_1_Px(i3) <= B1280 - 200 Then
+                            If ch_Teki1_1_Px(i3) <= ScreenWidth - 200 Then
                                 If ch_Teki1_1_Active(i3) = 1 Or ch_Teki1_1_BonBon(i3) = 0 Then
                                     If 10 <= (ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, j, j2) - ch_Teki1_1_Px(i3)) And (ch_Jiki1_1_Op1_1_Val1nt2d5w_1_1_1_x(j0, j, j2) - ch_Teki1_1_Px(i3)) <= 30 Then
                                         ' The hit window and the rule for enemy 55 match the first

@@ -38,11 +38,11 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_y(Kazu1, Kazu2) += CInt(ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_dy(Kazu1, Kazu2) * Math.Sin(0 + 4 * Kazu2 * Math.PI / 180))
 
                     ' The area test reads column 0, which equals Kazu2 here. The far-right limit
-                    ' is B1280 + 630 and the far-bottom limit is B720 + 1630.
+                    ' is ScreenWidth + 630 and the far-bottom limit is ScreenHeight + 1630.
                     If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_x(Kazu1, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_x(Kazu1, 0) >= B1280 + 30 + 600 _
+                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_x(Kazu1, 0) >= ScreenWidth + 30 + 600 _
                     Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_y(Kazu1, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_y(Kazu1, 0) >= B720 + 30 + 1600 Then
+                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_y(Kazu1, 0) >= ScreenHeight + 30 + 1600 Then
                         ' A parked shot sits far off screen with zero speed and active = 0, so Put
                         ' can reuse the slot.
                         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_0_x(Kazu1, Kazu2) = -2550
@@ -54,8 +54,8 @@ Partial Public Class Form1
                     ' A shot is not deactivated by a hit, so one shot can mark several enemies in
                     ' the same frame and keep flying.
                     For Kazu6 = 0 To ch_Teki1_1_MAX
-                        ' Enemies are only tested once their Px is at or left of B1280 - 200.
-                        If ch_Teki1_1_Px(Kazu6) <= B1280 - 200 Then
+                        ' Enemies are only tested once their Px is at or left of ScreenWidth - 200.
+                        If ch_Teki1_1_Px(Kazu6) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(Kazu6) = 1 Or ch_Teki1_1_BonBon(Kazu6) = 0 Then
                                 ' The hit window is offset from the enemy origin. The shot must be
                                 ' 10 to 30 pixels right of Px and 10 to 30 pixels below Py. For
@@ -174,9 +174,9 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, Kazu2) += CInt(ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_dy(Kazu1, Kazu2) * Math.Sin(0 + 4 * Kazu2 * Math.PI / 180))
 
                     If ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, 0) >= B1280 + 30 + 600 _
+                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, 0) >= ScreenWidth + 30 + 600 _
                     Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, 0) >= B720 + 30 + 1600 Then
+                    Or ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, 0) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, Kazu2) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, Kazu2) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_dx(Kazu1, Kazu2) = 0
@@ -184,7 +184,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_active(Kazu1, Kazu2) = 0
                     End If
                     For Kazu6 = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(Kazu6) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(Kazu6) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(Kazu6) = 1 Or ch_Teki1_1_BonBon(Kazu6) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, Kazu2) - ch_Teki1_1_Px(Kazu6) And ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_x(Kazu1, Kazu2) - ch_Teki1_1_Px(Kazu6) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, Kazu2) - ch_Teki1_1_Py(Kazu6) And ch_Jiki1_1_Op1_1_Val1nt3d_1_1_1_y(Kazu1, Kazu2) - ch_Teki1_1_Py(Kazu6) <= 30 Then
@@ -316,11 +316,11 @@ Partial Public Class Form1
 
                         ' The test uses the shot at (Kazu1, 0, 0) for every row and column. All 34
                         ' shots of a slot are parked in the same frame that shot 0 leaves the
-                        ' area. The right limit here is B1280 + 1630.
+                        ' area. The right limit here is ScreenWidth + 1630.
                         If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, 0, 0) <= -1630 _
-                        Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, 0, 0) >= B1280 + 30 + 1600 _
+                        Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, 0, 0) >= ScreenWidth + 30 + 1600 _
                         Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, 0, 0) <= -1630 _
-                        Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, 0, 0) >= B720 + 30 + 1600 Then
+                        Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, 0, 0) >= ScreenHeight + 30 + 1600 Then
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, Kazu2, Kazu3) = -2550
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, Kazu2, Kazu3) = -3550
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_dx(Kazu1, Kazu2, Kazu3) = 0
@@ -328,7 +328,7 @@ Partial Public Class Form1
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_active(Kazu1, Kazu2, Kazu3) = 0
                         End If
                         For Kazu6 = 0 To ch_Teki1_1_MAX
-                            If ch_Teki1_1_Px(Kazu6) <= B1280 - 200 Then
+                            If ch_Teki1_1_Px(Kazu6) <= ScreenWidth - 200 Then
                                 If ch_Teki1_1_Active(Kazu6) = 1 Or ch_Teki1_1_BonBon(Kazu6) = 0 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Px(Kazu6) And ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_x(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Px(Kazu6) <= 30 Then
                                         If 10 <= ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Py(Kazu6) And ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_0_y(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Py(Kazu6) <= 30 Then

@@ -103,7 +103,7 @@ Partial Public Class Form1
                         ' volley are removed together. The parked x of -2550 itself satisfies <=
                         ' -1630. That keeps the test true for every later (j,k) of that volley in
                         ' the same pass.
-                        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_x(i, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_x(i, 0, 0) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_y(i, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_y(i, 0, 0) >= B720 + 30 + 1600 Then
+                        If ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_x(i, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_x(i, 0, 0) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_y(i, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_y(i, 0, 0) >= ScreenHeight + 30 + 1600 Then
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_x(i, j, k) = -2550 '私用？
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_y(i, j, k) = -3550
                             ch_Jiki1_1_Op1_1_Val1nt3d5w_1_1_1_dx(i, j, k) = 0
@@ -116,8 +116,8 @@ Partial Public Class Form1
                         ' the parked coordinates. A hit does not deactivate the shot or stop the
                         ' loop, so one shot can mark several enemies.
                         For l = 0 To ch_Teki1_1_MAX
-                            If ch_Teki1_1_Px(l) <= B1280 - 200 Then
-                                ' Only enemies with Px <= B1280 - 200 are tested. They must also
+                            If ch_Teki1_1_Px(l) <= ScreenWidth - 200 Then
+                                ' Only enemies with Px <= ScreenWidth - 200 are tested. They must also
                                 ' have Active = 1 or BonBon still 0.
                                 If ch_Teki1_1_Active(l) = 1 Or ch_Teki1_1_BonBon(l) = 0 Then
                                     ' A hit needs the shot to be 10 to 30 pixels past the enemy
@@ -231,9 +231,9 @@ Partial Public Class Form1
                     ' example, x = 100 becomes 112.
                     ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, j) = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, j) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_dx(i, j) * Math.Cos((0 + 4 * j) * 3.141592653589793 / 180#))
                     ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, j) = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, j) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_dy(i, j) * Math.Sin((0 + 4 * j) * 3.141592653589793 / 180#))
-                    ' The right limit here is B1280 + 630, not the B1280 + 1630 used by the 3d5w
+                    ' The right limit here is ScreenWidth + 630, not the ScreenWidth + 1630 used by the 3d5w
                     ' shots.
-                    If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, 0) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, 0) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, j) = -2550 '私用？
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, j) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_dx(i, j) = 0
@@ -243,7 +243,7 @@ Partial Public Class Form1
                     '敵０
                     Dim l As Integer
                     For l = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(l) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(l) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(l) = 1 Or ch_Teki1_1_BonBon(l) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, j) - ch_Teki1_1_Px(l) And ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_x(i, j) - ch_Teki1_1_Px(l) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, j) - ch_Teki1_1_Py(l) And ch_Jiki1_1_Op1_1_Val1nt4d_1_1_0_y(i, j) - ch_Teki1_1_Py(l) <= 30 Then
@@ -341,7 +341,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) + ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_hcn(i, j)
                     ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, j) = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, j) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_dx(i, j) * Math.Cos((0 + 4 * j) * 3.141592653589793 / 180#))
                     ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) = ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_dy(i, j) * Math.Sin((0 + 4 * j) * 3.141592653589793 / 180#))
-                    If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, 0) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, 0) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, j) = -2550 '私用？
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_dx(i, j) = 0
@@ -351,7 +351,7 @@ Partial Public Class Form1
                     '敵０
                     Dim l As Integer
                     For l = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(l) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(l) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(l) = 1 Or ch_Teki1_1_BonBon(l) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, j) - ch_Teki1_1_Px(l) And ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_x(i, j) - ch_Teki1_1_Px(l) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) - ch_Teki1_1_Py(l) And ch_Jiki1_1_Op1_1_Val1nt4d_1_1_1_y(i, j) - ch_Teki1_1_Py(l) <= 30 Then

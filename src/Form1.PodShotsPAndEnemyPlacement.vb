@@ -130,9 +130,9 @@ Partial Public Class Form1
                         ' since y grows downward.
                         ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, Kazu2, Kazu3) = ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, Kazu2, Kazu3) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_dy(Kazu1, Kazu2, Kazu3) * (1 + Kazu2) * Math.Sin(-20.0 * (Math.PI / 180.0 * 1.0) + (20 * Kazu3) * Math.PI / 180.0) + 9 * ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_hcn(Kazu1, Kazu2, Kazu3) * Math.PI / 180.0)
 
-                        ' The limits lie far outside the field: -1630 on the low side, and B1280 +
-                        ' 1630 for x and B720 + 1630 for y on the high side.
-                        If (ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_x(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_x(Kazu1, 0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, 0, 0) >= (B720 + 30 + 1600)) Then
+                        ' The limits lie far outside the field: -1630 on the low side, and ScreenWidth +
+                        ' 1630 for x and ScreenHeight + 1630 for y on the high side.
+                        If (ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_x(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_x(Kazu1, 0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_y(Kazu1, 0, 0) >= (ScreenHeight + 30 + 1600)) Then
                             ' A cleared shot is parked far off the field with zero speed and
                             ' marked free. The launch step sets its position and speed again
                             ' before reuse.
@@ -145,8 +145,8 @@ Partial Public Class Form1
 
                         For Kazu4 = 0 To ch_Teki1_1_MAX
                             ' Enemies still within 200 px of the right edge cannot be hit, so one
-                            ' placed by PutTeki1_1 at B1280 + 200 must travel 400 px left first.
-                            If (ch_Teki1_1_Px(Kazu4) <= B1280 - 200) Then
+                            ' placed by PutTeki1_1 at ScreenWidth + 200 must travel 400 px left first.
+                            If (ch_Teki1_1_Px(Kazu4) <= ScreenWidth - 200) Then
                                 If (ch_Teki1_1_Active(Kazu4) = 1 Or ch_Teki1_1_BonBon(Kazu4) = 0) Then
                                     ' A hit needs the shot to lie 10 to 30 px right of and below
                                     ' the enemy's position, ends included. With an enemy at (500,
@@ -290,7 +290,7 @@ Partial Public Class Form1
                         ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, Kazu2, Kazu3) = ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, Kazu2, Kazu3) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_dx(Kazu1, Kazu2, Kazu3) * (1 + Kazu2) * Math.Cos(-20.0 * (Math.PI / 180.0 * 1.0) + (20 * Kazu3) * Math.PI / 180.0) + 9 * ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_hcn(Kazu1, Kazu2, Kazu3) * Math.PI / 180.0)
                         ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, Kazu2, Kazu3) = ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, Kazu2, Kazu3) + CInt(ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_dy(Kazu1, Kazu2, Kazu3) * (1 + Kazu2) * Math.Sin(-20.0 * (Math.PI / 180.0 * 1.0) + (20 * Kazu3) * Math.PI / 180.0) + 9 * ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_hcn(Kazu1, Kazu2, Kazu3) * Math.PI / 180.0)
 
-                        If (ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, 0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, 0, 0) >= (B720 + 30 + 1600)) Then
+                        If (ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, 0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, 0, 0) <= (-1280 - 350) Or ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, 0, 0) >= (ScreenHeight + 30 + 1600)) Then
                             ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, Kazu2, Kazu3) = -2550
                             ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, Kazu2, Kazu3) = -3550
                             ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_dx(Kazu1, Kazu2, Kazu3) = 0
@@ -299,7 +299,7 @@ Partial Public Class Form1
                         End If
 
                         For Kazu4 = 0 To ch_Teki1_1_MAX
-                            If (ch_Teki1_1_Px(Kazu4) <= B1280 - 200) Then
+                            If (ch_Teki1_1_Px(Kazu4) <= ScreenWidth - 200) Then
                                 If (ch_Teki1_1_Active(Kazu4) = 1 Or ch_Teki1_1_BonBon(Kazu4) = 0) Then
                                     If (10 <= ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Px(Kazu4) And ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_x(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Px(Kazu4) <= 30) Then
                                         If (10 <= ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Py(Kazu4) And ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_y(Kazu1, Kazu2, Kazu3) - ch_Teki1_1_Py(Kazu4) <= 30) Then
@@ -326,8 +326,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Places enemy ti1_1 just past the right edge at a random height from 0 to B720 - 31. It does
-    ''' nothing if the slot is active. B720 must be at least 30, or Random.Next throws
+    ''' Places enemy ti1_1 just past the right edge at a random height from 0 to ScreenHeight - 31. It does
+    ''' nothing if the slot is active. ScreenHeight must be at least 30, or Random.Next throws
     ''' ArgumentOutOfRangeException.
     ''' </summary>
     Private Sub PutTeki1_1(ByVal ti1_1 As Integer, ByVal ADD_DX As Integer, ByVal ADD_DY As Integer)
@@ -335,8 +335,8 @@ Partial Public Class Form1
 
         If (ch_Teki1_1_Active(ti1_1) = 0) Then
 
-            ch_Teki1_1_Px(ti1_1) = B1280 + 200
-            ch_Teki1_1_Py(ti1_1) = rnd.Next(B720 - 30)
+            ch_Teki1_1_Px(ti1_1) = ScreenWidth + 200
+            ch_Teki1_1_Py(ti1_1) = rnd.Next(ScreenHeight - 30)
 
             ch_Teki1_1_Dx(ti1_1) = ADD_DX
             ch_Teki1_1_Dy(ti1_1) = ADD_DY

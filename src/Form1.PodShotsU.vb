@@ -50,9 +50,9 @@ Partial Public Class Form1
                     ' y.
                     ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, Num4) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_dx(Num3, Num4) * Math.Cos(0D + 4 * Num4 * Math.PI / 180))
                     ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_y(Num3, Num4) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_dy(Num3, Num4) * Math.Sin(0D + 4 * Num4 * Math.PI / 180))
-                    ' The test reads column 0 of the wave. The box runs from -1630 to B1280 + 630
-                    ' in x and from -1630 to B720 + 1630 in y.
-                    If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_y(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_y(Num3, 0) >= B720 + 30 + 1600) Then
+                    ' The test reads column 0 of the wave. The box runs from -1630 to ScreenWidth + 630
+                    ' in x and from -1630 to ScreenHeight + 1630 in y.
+                    If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_y(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_y(Num3, 0) >= ScreenHeight + 30 + 1600) Then
                         ' A retired shot is parked far outside the box and marked inactive, so
                         ' later frames skip it.
                         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_0_x(Num3, Num4) = -2550
@@ -66,8 +66,8 @@ Partial Public Class Form1
                     'Collision with Enemy
                     For Num1 = 0 To ch_Teki1_1_MAX
                         ' This pass runs even on the frame the shot was retired, using the parked
-                        ' coordinates. Only enemies with Px at most B1280 - 200 are tested.
-                        If (ch_Teki1_1_Px(Num1) <= B1280 - 200) Then
+                        ' coordinates. Only enemies with Px at most ScreenWidth - 200 are tested.
+                        If (ch_Teki1_1_Px(Num1) <= ScreenWidth - 200) Then
                             'Teki not dead or Teki is Bonbon
                             If (ch_Teki1_1_Active(Num1) = 1 Or ch_Teki1_1_BonBon(Num1) = 0) Then
                                 ' A hit needs the shot to sit 10 to 30 to the right of and below
@@ -202,7 +202,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, Num4) += ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_hcn(Num3, Num4)
                     ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, Num4) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_dx(Num3, Num4) * Math.Cos(0D + 4 * Num4 * Math.PI / 180))
                     ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, Num4) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_dy(Num3, Num4) * Math.Sin(0D + 4 * Num4 * Math.PI / 180))
-                    If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, 0) >= B720 + 30 + 1600) Then
+                    If (ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, 0) >= ScreenHeight + 30 + 1600) Then
                         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, Num4) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_y(Num3, Num4) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_dx(Num3, Num4) = 0
@@ -212,7 +212,7 @@ Partial Public Class Form1
 
                     'Collision with Enemy
                     For Num1 = 0 To ch_Teki1_1_MAX
-                        If (ch_Teki1_1_Px(Num1) <= B1280 - 200) Then
+                        If (ch_Teki1_1_Px(Num1) <= ScreenWidth - 200) Then
                             'Teki not dead or Teki is Bonbon
                             If (ch_Teki1_1_Active(Num1) = 1 Or ch_Teki1_1_BonBon(Num1) = 0) Then
                                 If (10 <= ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, Num4) - ch_Teki1_1_Px(Num1) And ch_Jiki1_1_Op1_1_Val1nt1d_1_1_1_x(Num3, Num4) - ch_Teki1_1_Px(Num1) <= 30) Then
@@ -353,9 +353,9 @@ Partial Public Class Form1
                         ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, Num4, Num5) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_dx(Num3, Num4, Num5) * Math.Cos(-0.3490658503988659 + 10 * Num4 * Math.PI / 180))
                         ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, Num4, Num5) += CInt(ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_dy(Num3, Num4, Num5) * Math.Sin(-0.3490658503988659 + 10 * Num4 * Math.PI / 180))
                         ' Only element (Num3, 0, 0) is tested, so once it leaves, every slot of
-                        ' that wave is retired as the loop reaches it. The x limit here is B1280 +
+                        ' that wave is retired as the loop reaches it. The x limit here is ScreenWidth +
                         ' 1630, wider than for the single shots.
-                        If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, 0, 0) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, 0, 0) >= B720 + 30 + 1600) Then
+                        If (ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, 0, 0) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, 0, 0) >= ScreenHeight + 30 + 1600) Then
                             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, Num4, Num5) = -2550
                             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_y(Num3, Num4, Num5) = -3550
                             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_dx(Num3, Num4, Num5) = 0
@@ -365,7 +365,7 @@ Partial Public Class Form1
 
                         'Collision with Enemy
                         For Num1 = 0 To ch_Teki1_1_MAX
-                            If (ch_Teki1_1_Px(Num1) <= B1280 - 200) Then
+                            If (ch_Teki1_1_Px(Num1) <= ScreenWidth - 200) Then
                                 'Teki not dead or Teki is Bonbon
                                 If (ch_Teki1_1_Active(Num1) = 1 Or ch_Teki1_1_BonBon(Num1) = 0) Then
                                     If (10 <= ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, Num4, Num5) - ch_Teki1_1_Px(Num1) And ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_0_x(Num3, Num4, Num5) - ch_Teki1_1_Px(Num1) <= 30) Then

@@ -79,9 +79,9 @@ Partial Public Class Form1
 
                         ' The test reads only element (Kazu0, 0, 0), the -20 degree shot, so every
                         ' direction and sub-slot of group Kazu0 is cleared together once that one
-                        ' shot passes a limit. If B1280 is 1280, the right-hand limit is 1280 + 30
+                        ' shot passes a limit. If ScreenWidth is 1280, the right-hand limit is 1280 + 30
                         ' + 1600 = 2910.
-                        If ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_x(Kazu0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_x(Kazu0, 0, 0) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_y(Kazu0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_y(Kazu0, 0, 0) >= B720 + 30 + 1600 Then
+                        If ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_x(Kazu0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_x(Kazu0, 0, 0) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_y(Kazu0, 0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_y(Kazu0, 0, 0) >= ScreenHeight + 30 + 1600 Then
                             '画面外
                             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_x(Kazu0, Kazu1, Kazu2) = -2550
                             ch_Jiki1_1_Op1_1_Val1nt1d5w_1_1_1_y(Kazu0, Kazu1, Kazu2) = -3550
@@ -95,9 +95,9 @@ Partial Public Class Form1
                         ' with all 180 spread slots active that is 180 * 111 enemy checks per
                         ' call.
                         For Kazu01 As Integer = 0 To ch_Teki1_1_MAX
-                            ' Enemies with Px above B1280 - 200 are skipped, so no hit is
+                            ' Enemies with Px above ScreenWidth - 200 are skipped, so no hit is
                             ' registered on them near the right side of the area.
-                            If ch_Teki1_1_Px(Kazu01) <= B1280 - 200 Then
+                            If ch_Teki1_1_Px(Kazu01) <= ScreenWidth - 200 Then
                                 ' Or lets an enemy through if it is active or if it is not yet
                                 ' blown up, so either flag on its own is enough for it to be hit.
                                 If ch_Teki1_1_Active(Kazu01) = 1 Or ch_Teki1_1_BonBon(Kazu01) = 0 Then
@@ -220,9 +220,9 @@ Partial Public Class Form1
                         CInt(ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_dx(Kazu0, Kazu1) * Math.Cos(0 + 4 * Kazu1 * 3.141592653589793 / 180))
                     ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, Kazu1) +=
                             CInt(ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_dy(Kazu0, Kazu1) * Math.Sin(0 + 4 * Kazu1 * 3.141592653589793 / 180))
-                    ' The right-hand limit is B1280 + 630, tighter than the 1630 margins on the
+                    ' The right-hand limit is ScreenWidth + 630, tighter than the 1630 margins on the
                     ' other sides. As with the spread shot, only element (Kazu0, 0) is tested.
-                    If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, 0) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, 0) >= ScreenHeight + 30 + 1600 Then
                         '画面外
                         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, Kazu1) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, Kazu1) = -3550
@@ -232,7 +232,7 @@ Partial Public Class Form1
                     End If
 
                     For Kazu01 As Integer = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(Kazu01) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(Kazu01) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(Kazu01) = 1 Or ch_Teki1_1_BonBon(Kazu01) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, Kazu1) - ch_Teki1_1_Px(Kazu01) And ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_x(Kazu0, Kazu1) - ch_Teki1_1_Px(Kazu01) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, Kazu1) - ch_Teki1_1_Py(Kazu01) And ch_Jiki1_1_Op1_1_Val1nt2d_1_1_0_y(Kazu0, Kazu1) - ch_Teki1_1_Py(Kazu01) <= 30 Then
@@ -341,7 +341,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, Kazu1) +=
                             CInt(ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_dy(Kazu0, Kazu1) * Math.Sin(0 + 4 * Kazu1 * 3.141592653589793 / 180))
                     ' Same limits as the option 0 shots, including the tighter right-hand edge.
-                    If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, 0) >= B1280 + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, 0) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, 0) >= ScreenWidth + 30 + 600 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, 0) <= -1630 Or ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, 0) >= ScreenHeight + 30 + 1600 Then
                         '画面外
                         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, Kazu1) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, Kazu1) = -3550
@@ -351,7 +351,7 @@ Partial Public Class Form1
                     End If
 
                     For Kazu01 As Integer = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(Kazu01) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(Kazu01) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(Kazu01) = 1 Or ch_Teki1_1_BonBon(Kazu01) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, Kazu1) - ch_Teki1_1_Px(Kazu01) And ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_x(Kazu0, Kazu1) - ch_Teki1_1_Px(Kazu01) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, Kazu1) - ch_Teki1_1_Py(Kazu01) And ch_Jiki1_1_Op1_1_Val1nt2d_1_1_1_y(Kazu0, Kazu1) - ch_Teki1_1_Py(Kazu01) <= 30 Then

@@ -32,9 +32,9 @@ Partial Public Class Form1
                     ' Only index 0 exists in this row, so this tests the shot itself. The limits
                     ' run far past the screen edges, so a shot is kept well after it leaves view.
                     If ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_x(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_x(I, 0) >= B1280 + 30 + 600 _
+                    Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_x(I, 0) >= ScreenWidth + 30 + 600 _
                     Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_y(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_y(I, 0) >= B720 + 30 + 1600 Then
+                    Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_y(I, 0) >= ScreenHeight + 30 + 1600 Then
 
                         ' A parked shot has zero speed and active 0, which lets the launch routine
                         ' reuse the slot.
@@ -45,10 +45,10 @@ Partial Public Class Form1
                         ch_Jiki1_1_Op1_1_Val1ntd_1_1_1_active(I, J) = 0
                     End If
 
-                    ' Enemies beyond B1280 - 200 are skipped, so shots cannot flag targets still
+                    ' Enemies beyond ScreenWidth - 200 are skipped, so shots cannot flag targets still
                     ' entering from the right.
                     For ii = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(ii) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(ii) <= ScreenWidth - 200 Then
                             ' An enemy is tested if it is active, or if it has not yet been
                             ' flagged as hit.
                             If ch_Teki1_1_Active(ii) = 1 Or ch_Teki1_1_BonBon(ii) = 0 Then
@@ -160,12 +160,12 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, J) += CInt(ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_dy(I, J) * Math.Sin(-20 * Math.PI / 180 + 10 * J * Math.PI / 180))
 
                     ' The test reads shot 0 of the row, so every shot in the row is parked on the
-                    ' frame that shot 0 crosses a limit. The right limit here is 1600 past B1280 +
+                    ' frame that shot 0 crosses a limit. The right limit here is 1600 past ScreenWidth +
                     ' 30, against 600 in the single-shot mover.
                     If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, 0) >= B1280 + 30 + 1600 _
+                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, 0) >= ScreenWidth + 30 + 1600 _
                     Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, 0) >= B720 + 30 + 1600 Then
+                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, 0) >= ScreenHeight + 30 + 1600 Then
 
                         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, J) = -2550
                         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, J) = -3550
@@ -175,7 +175,7 @@ Partial Public Class Form1
                     End If
 
                     For ii = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(ii) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(ii) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(ii) = 1 Or ch_Teki1_1_BonBon(ii) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, J) - ch_Teki1_1_Px(ii) And ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_x(I, J) - ch_Teki1_1_Px(ii) <= 30 Then 'Jiki Op5 自機
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, J) - ch_Teki1_1_Py(ii) And ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_0_y(I, J) - ch_Teki1_1_Py(ii) <= 30 Then 'Jiki Op5 自機
@@ -269,9 +269,9 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, J) += CInt(ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_dy(I, J) * Math.Sin(-20 * Math.PI / 180 + 10 * J * Math.PI / 180))
 
                     If ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, 0) >= B1280 + 30 + 1600 _
+                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, 0) >= ScreenWidth + 30 + 1600 _
                     Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, 0) <= -1630 _
-                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, 0) >= B720 + 30 + 1600 Then
+                    Or ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, 0) >= ScreenHeight + 30 + 1600 Then
 
                         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, J) = -2550
                         ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, J) = -3550
@@ -281,7 +281,7 @@ Partial Public Class Form1
                     End If
 
                     For ii = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(ii) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(ii) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(ii) = 1 Or ch_Teki1_1_BonBon(ii) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, J) - ch_Teki1_1_Px(ii) And ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_x(I, J) - ch_Teki1_1_Px(ii) <= 30 Then 'Jiki Op5 自機
                                     If 10 <= ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, J) - ch_Teki1_1_Py(ii) And ch_Jiki1_1_Op1_1_Val1ntd5w_1_1_1_y(I, J) - ch_Teki1_1_Py(ii) <= 30 Then 'Jiki Op5 自機

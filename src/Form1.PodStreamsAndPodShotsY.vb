@@ -193,7 +193,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_0_dx(zD0, zD1) * Math.Cos(0 + ((4 * zD1 * 3.141592653589793) / 180)))
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_0_dy(zD0, zD1) * Math.Sin(0 + ((4 * zD1 * 3.141592653589793) / 180)))
 
-                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, 0) >= (B720 + 30 + 1600)) Then
+                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, 0) >= (ScreenHeight + 30 + 1600)) Then
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, zD1) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_0_y(zD0, zD1) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_0_dx(zD0, zD1) = 0
@@ -202,7 +202,7 @@ Partial Public Class Form1
 
                     End If
                     For zy = 0 To 110 Step 1
-                        If ch_Teki1_1_Px(zy) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(zy) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(zy) = 1 Or ch_Teki1_1_BonBon(zy) = 0 Then
 
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, zD1) - ch_Teki1_1_Px(zy) And ch_Jiki1_1_Op1_1_Val1nt_1_1_0_x(zD0, zD1) - ch_Teki1_1_Px(zy) <= 30 Then
@@ -415,7 +415,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_1_dx(zD0, zD1) * Math.Cos(0 + ((4 * zD1 * 3.141592653589793) / 180)))
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_1_dy(zD0, zD1) * Math.Sin(0 + ((4 * zD1 * 3.141592653589793) / 180)))
 
-                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, 0) >= (B720 + 30 + 1600)) Then
+                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, 0) >= (ScreenHeight + 30 + 1600)) Then
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, zD1) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_1_y(zD0, zD1) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_1_dx(zD0, zD1) = 0
@@ -424,7 +424,7 @@ Partial Public Class Form1
 
                     End If
                     For zy = 0 To 110 Step 1
-                        If ch_Teki1_1_Px(zy) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(zy) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(zy) = 1 Or ch_Teki1_1_BonBon(zy) = 0 Then
 
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, zD1) - ch_Teki1_1_Px(zy) And ch_Jiki1_1_Op1_1_Val1nt_1_1_1_x(zD0, zD1) - ch_Teki1_1_Px(zy) <= 30 Then
@@ -638,7 +638,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_2_dx(zD0, zD1) * Math.Cos(0 + ((4 * zD1 * 3.141592653589793) / 180)))
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_2_dy(zD0, zD1) * Math.Sin(0 + ((4 * zD1 * 3.141592653589793) / 180)))
 
-                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, 0) >= (B720 + 30 + 1600)) Then
+                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, 0) >= (ScreenHeight + 30 + 1600)) Then
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, zD1) = -2550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_2_y(zD0, zD1) = -3550
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_2_dx(zD0, zD1) = 0
@@ -647,7 +647,7 @@ Partial Public Class Form1
 
                     End If
                     For zy = 0 To 110 Step 1
-                        If ch_Teki1_1_Px(zy) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(zy) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(zy) = 1 Or ch_Teki1_1_BonBon(zy) = 0 Then
 
                                 If 10 <= ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, zD1) - ch_Teki1_1_Px(zy) And ch_Jiki1_1_Op1_1_Val1nt_1_1_2_x(zD0, zD1) - ch_Teki1_1_Px(zy) <= 30 Then
@@ -883,9 +883,9 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1nt_1_1_3_dy(zD0, zD1) * Math.Sin(0 + ((4 * zD1 * 3.141592653589793) / 180)))
 
                     '********************************************
-                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_3_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_x(zD0, 0) >= (B1280 + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, 0) >= (B720 + 30 + 1600)) Then
-                        ' A shot more than 1630 past the left or top edge, or past B1280 + 1630 or
-                        ' B720 + 1630, is parked far off screen, stopped and marked inactive so
+                    If (ch_Jiki1_1_Op1_1_Val1nt_1_1_3_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_x(zD0, 0) >= (ScreenWidth + 30 + 1600) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1nt_1_1_3_y(zD0, 0) >= (ScreenHeight + 30 + 1600)) Then
+                        ' A shot more than 1630 past the left or top edge, or past ScreenWidth + 1630 or
+                        ' ScreenHeight + 1630, is parked far off screen, stopped and marked inactive so
                         ' Put can reuse the slot. The hit scan below still runs in this call with
                         ' the parked position.
                         ch_Jiki1_1_Op1_1_Val1nt_1_1_3_x(zD0, zD1) = -2550
@@ -898,9 +898,9 @@ Partial Public Class Form1
                     '********************************************
                     For zy = 0 To 110 Step 1
                         ' Scans enemies 0 to 110, which matches ch_Teki1_1_MAX, so the enemy
-                        ' arrays need at least 111 entries. Enemies right of B1280 - 200 cannot be
+                        ' arrays need at least 111 entries. Enemies right of ScreenWidth - 200 cannot be
                         ' hit.
-                        If ch_Teki1_1_Px(zy) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(zy) <= ScreenWidth - 200 Then
                             ' VB Or evaluates both sides. An enemy qualifies if it is active or
                             ' not yet marked destroyed.
                             If ch_Teki1_1_Active(zy) = 1 Or ch_Teki1_1_BonBon(zy) = 0 Then
@@ -1010,7 +1010,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Same as the move for Val1nt_1_1_3, but over slots 0 to 5, with zero wave steps and a right
-    ''' limit of B1280 + 630.
+    ''' limit of ScreenWidth + 630.
     ''' </summary>
     Public Sub MoveJiki1_1_Op1_1_Val1ntd_1_1_0()
         Dim zy As Integer
@@ -1052,8 +1052,8 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, zD1) = ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, zD1) + CInt(ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_dy(zD0, zD1) * Math.Sin(0 + ((4 * zD1 * 3.141592653589793) / 180)))
 
                     '********************************************
-                    If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_x(zD0, 0) >= (B1280 + 30 + 600) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, 0) >= (B720 + 30 + 1600)) Then
-                        ' The right limit here is B1280 + 30 + 600, so these shots are freed
+                    If (ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_x(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_x(zD0, 0) >= (ScreenWidth + 30 + 600) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, 0) <= (0 - 1600 - 30) Or ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, 0) >= (ScreenHeight + 30 + 1600)) Then
+                        ' The right limit here is ScreenWidth + 30 + 600, so these shots are freed
                         ' sooner on that side than on the others.
                         ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_x(zD0, zD1) = -2550
                         ch_Jiki1_1_Op1_1_Val1ntd_1_1_0_y(zD0, zD1) = -3550
@@ -1064,7 +1064,7 @@ Partial Public Class Form1
                     End If
                     '********************************************
                     For zy = 0 To 110 Step 1
-                        If ch_Teki1_1_Px(zy) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(zy) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(zy) = 1 Or ch_Teki1_1_BonBon(zy) = 0 Then
 
 

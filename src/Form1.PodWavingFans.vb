@@ -20,7 +20,7 @@ Partial Public Class Form1
                     ' five shots of a slot are retired together. For t 0 to 3 this reads shot 4's
                     ' position from the previous frame. Once shot 4 is parked, every other active
                     ' shot in the slot is retired on its next move.
-                    If ch_Jiki1_1_Op1_1_Val5nt_1_1_0_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_x(m, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_y(m, 4) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nt_1_1_0_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_x(m, 4) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_0_y(m, 4) >= ScreenHeight + 30 + 1600 Then
                         ' Retired shots are parked at -2550, -3550, beyond the removal limits,
                         ' with zero speed, so they stay there until relaunched.
                         ch_Jiki1_1_Op1_1_Val5nt_1_1_0_x(m, t) = -2550
@@ -31,9 +31,9 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        ' Enemies whose x is greater than B1280 - 200 cannot be hit by these
+                        ' Enemies whose x is greater than ScreenWidth - 200 cannot be hit by these
                         ' shots.
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             ' An enemy is tested while it is active or still unmarked. So an
                             ' inactive enemy with BonBon 0 can be hit, and an active one that is
                             ' already marked is simply marked again.
@@ -216,7 +216,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nt_1_1_1_dy(m, t) * Math.Sin(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ' As in the other move routines, removal depends on shot 4's position, so the
                     ' whole slot is retired together.
-                    If ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, 4) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, 4) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, 4) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5nt_1_1_1_dx(m, t) = 0
@@ -225,7 +225,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nt_1_1_1_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nt_1_1_1_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
@@ -421,7 +421,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_0_dx(m, t) * Math.Cos(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_0_dy(m, t) * Math.Sin(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ' Removal still depends on shot 4, whose y includes the wave offset.
-                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, 4) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, 4) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, 4) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_0_dx(m, t) = 0
@@ -430,7 +430,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_0_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_0_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then
@@ -613,7 +613,7 @@ Partial Public Class Form1
                     ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) + ch_Jiki1_1_Op1_1_Val5nth_1_1_1_hcn(m, t)
                     ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dx(m, t) * Math.Cos(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
                     ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) + CInt(ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dy(m, t) * Math.Sin(-8 * Math.PI / 180 + (4 * t * Math.PI / 180)))
-                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) >= B1280 + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) >= B720 + 30 + 1600 Then
+                    If ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, 4) >= ScreenWidth + 30 + 1600 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) <= -1630 Or ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, 4) >= ScreenHeight + 30 + 1600 Then
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) = -2550
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) = -3550
                         ch_Jiki1_1_Op1_1_Val5nth_1_1_1_dx(m, t) = 0
@@ -622,7 +622,7 @@ Partial Public Class Form1
                     End If
                     Dim n As Integer
                     For n = 0 To ch_Teki1_1_MAX
-                        If ch_Teki1_1_Px(n) <= B1280 - 200 Then
+                        If ch_Teki1_1_Px(n) <= ScreenWidth - 200 Then
                             If ch_Teki1_1_Active(n) = 1 Or ch_Teki1_1_BonBon(n) = 0 Then
                                 If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) - ch_Teki1_1_Px(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_x(m, t) - ch_Teki1_1_Px(n) <= 30 Then
                                     If 10 <= ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) - ch_Teki1_1_Py(n) And ch_Jiki1_1_Op1_1_Val5nth_1_1_1_y(m, t) - ch_Teki1_1_Py(n) <= 30 Then

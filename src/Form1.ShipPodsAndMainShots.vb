@@ -10,22 +10,22 @@ Partial Public Class Form1
             ch_Back1_2_Px = 0 : ch_Back1_2_Py = 0
         End If
         ' Layer speeds are 2, 4 and 6 px per frame. Each layer wraps back to 0 once it has moved a
-        ' full B1280 left, and any overshoot past -B1280 is dropped on the wrap.
+        ' full ScreenWidth left, and any overshoot past -ScreenWidth is dropped on the wrap.
         ch_Back1_0_Dx = -2
         ch_Back1_0_Px = ch_Back1_0_Px + ch_Back1_0_Dx
-        If ch_Back1_0_Px <= -B1280 Then
+        If ch_Back1_0_Px <= -ScreenWidth Then
             ch_Back1_0_Px = 0
         End If
         ''''''
         ch_Back1_1_Dx = -4
         ch_Back1_1_Px = ch_Back1_1_Px + ch_Back1_1_Dx
-        If ch_Back1_1_Px <= -B1280 Then
+        If ch_Back1_1_Px <= -ScreenWidth Then
             ch_Back1_1_Px = 0
         End If
         ''''''
         ch_Back1_2_Dx = -6
         ch_Back1_2_Px = ch_Back1_2_Px + ch_Back1_2_Dx
-        If ch_Back1_2_Px <= -B1280 Then
+        If ch_Back1_2_Px <= -ScreenWidth Then
             ch_Back1_2_Px = 0
         End If
         ''''''
@@ -33,11 +33,11 @@ Partial Public Class Form1
 
     Private Sub MoveJiki1_1_Bk1_1()
         If ch_Jiki1_1_Bk1_1_Active = 1 Then
-            ' Frames 200 to 250 pin the booster at x -50, y (B720 - 480) / 2. From 251 to 380 it
+            ' Frames 200 to 250 pin the booster at x -50, y (ScreenHeight - 480) / 2. From 251 to 380 it
             ' slides left 5 px per frame, 130 frames or 650 px, ending near x -700.
             If m_GameTime >= 200 And m_GameTime <= 250 Then
                 ch_Jiki1_1_Bk1_1_Px = -50
-                ch_Jiki1_1_Bk1_1_Py = (B720 - 480) / 2
+                ch_Jiki1_1_Bk1_1_Py = (ScreenHeight - 480) / 2
             End If
             If m_GameTime >= 251 And m_GameTime <= 380 Then
                 ch_Jiki1_1_Bk1_1_Dx = -5
@@ -59,7 +59,7 @@ Partial Public Class Form1
             If m_Back_No = 1 Then
                 If m_GameTime = 200 Then
                     ch_Jiki1_1_Px = 100
-                    ch_Jiki1_1_Py = (B720 - 50) / 2
+                    ch_Jiki1_1_Py = (ScreenHeight - 50) / 2
                 End If
             End If
             If m_Back_No >= 2 Then
@@ -68,7 +68,7 @@ Partial Public Class Form1
                 ' = 100, the same spot used for back 1.
                 If m_GameTime = 200 Then
                     ch_Jiki1_1_Px = -200
-                    ch_Jiki1_1_Py = (B720 - 50) / 2
+                    ch_Jiki1_1_Py = (ScreenHeight - 50) / 2
                 End If
                 If m_GameTime >= 201 And m_GameTime <= 220 Then
                     'Dx Up
@@ -86,15 +86,15 @@ Partial Public Class Form1
             If ch_Jiki1_1_Px <= 0 Then
                 ch_Jiki1_1_Px = 0
             End If
-            If ch_Jiki1_1_Px >= B1280 - 500 Then
-                ch_Jiki1_1_Px = B1280 - 500
+            If ch_Jiki1_1_Px >= ScreenWidth - 500 Then
+                ch_Jiki1_1_Px = ScreenWidth - 500
             End If
             'Py Reset
             If ch_Jiki1_1_Py <= 100 Then
                 ch_Jiki1_1_Py = 100
             End If
-            If ch_Jiki1_1_Py >= B720 - 40 - 100 Then
-                ch_Jiki1_1_Py = B720 - 40 - 100
+            If ch_Jiki1_1_Py >= ScreenHeight - 40 - 100 Then
+                ch_Jiki1_1_Py = ScreenHeight - 40 - 100
             End If
             'ch_Jiki1_1_Bkup
             If ch_Jiki1_1_BkfCt1_1 >= 0 And ch_Jiki1_1_BkfCt1_1 <= 20 Then
@@ -221,9 +221,9 @@ Partial Public Class Form1
                 ch_Jiki1_1_Shot1_1_Px(m_v01) = ch_Jiki1_1_Shot1_1_Px(m_v01) + ch_Jiki1_1_Shot1_1_Dx(m_v01)
                 ch_Jiki1_1_Shot1_1_Py(m_v01) = ch_Jiki1_1_Shot1_1_Py(m_v01) + ch_Jiki1_1_Shot1_1_Dy(m_v01)
 
-                ' At 40 px per frame a shot is retired once it reaches B1280 + 100 and parked at
+                ' At 40 px per frame a shot is retired once it reaches ScreenWidth + 100 and parked at
                 ' -5550. The collision tests below still run for it on this frame.
-                If ch_Jiki1_1_Shot1_1_Px(m_v01) >= B1280 + 100 Then
+                If ch_Jiki1_1_Shot1_1_Px(m_v01) >= ScreenWidth + 100 Then
                     ch_Jiki1_1_Shot1_1_Px(m_v01) = -5550
                     ch_Jiki1_1_Shot1_1_Py(m_v01) = -5550
                     ch_Jiki1_1_Shot1_1_Active(m_v01) = 0
@@ -232,9 +232,9 @@ Partial Public Class Form1
                 'Teki1_1_Tm01
                 For m_v02 = 0 To ch_Teki1_1_MAX
                     ' A hit needs the shot's left edge between enemy Px - 70 and Px + 30, and its
-                    ' top between enemy Py - 30 and Py + 60. Enemies at or right of B1280 - 200
+                    ' top between enemy Py - 30 and Py + 60. Enemies at or right of ScreenWidth - 200
                     ' cannot be hit.
-                    If ch_Teki1_1_Px(m_v02) <= B1280 - 200 And _
+                    If ch_Teki1_1_Px(m_v02) <= ScreenWidth - 200 And _
                     ch_Jiki1_1_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_Px(m_v02) - 40 And _
                     ch_Jiki1_1_Shot1_1_Px(m_v01) <= ch_Teki1_1_Px(m_v02) + 30 And _
                     ch_Jiki1_1_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_Py(m_v02) And _
@@ -263,9 +263,9 @@ Partial Public Class Form1
                 For m_v03 = 0 To ch_Teki1_1_MAX
                     For m_v04 = 0 To 6
                         ' For a projectile hit, the shot's left edge must lie from x - 40 to x +
-                        ' 40 and its top from y - 30 to y + 30. Projectiles at or right of B1280 -
+                        ' 40 and its top from y - 30 to y + 30. Projectiles at or right of ScreenWidth -
                         ' 300 are skipped.
-                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= B1280 - 300 And _
+                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= ScreenWidth - 300 And _
                         ch_Jiki1_1_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) - 10 And _
                         ch_Jiki1_1_Shot1_1_Px(m_v01) <= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) + 40 And _
                         ch_Jiki1_1_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_y(m_v03, m_v04) And _
@@ -377,7 +377,7 @@ Partial Public Class Form1
                 ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) = ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) + ch_Jiki1_1_Op1_0_Shot1_1_Dx(m_v01)
                 ch_Jiki1_1_Op1_0_Shot1_1_Py(m_v01) = ch_Jiki1_1_Op1_0_Shot1_1_Py(m_v01) + ch_Jiki1_1_Op1_0_Shot1_1_Dy(m_v01)
 
-                If ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) >= B1280 + 100 Then
+                If ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) >= ScreenWidth + 100 Then
                     ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) = -5550
                     ch_Jiki1_1_Op1_0_Shot1_1_Py(m_v01) = -5550
                     ch_Jiki1_1_Op1_0_Shot1_1_Active(m_v01) = 0
@@ -385,9 +385,9 @@ Partial Public Class Form1
 
                 'Teki1_1_Tm01
                 For m_v02 = 0 To ch_Teki1_1_MAX
-                    ' Pod 0's shots use the same enemy hit box as ship shots, including the B1280
+                    ' Pod 0's shots use the same enemy hit box as ship shots, including the ScreenWidth
                     ' - 200 cutoff.
-                    If ch_Teki1_1_Px(m_v02) <= B1280 - 200 And _
+                    If ch_Teki1_1_Px(m_v02) <= ScreenWidth - 200 And _
                     ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_Px(m_v02) - 40 And _
                     ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) <= ch_Teki1_1_Px(m_v02) + 30 And _
                     ch_Jiki1_1_Op1_0_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_Py(m_v02) And _
@@ -414,7 +414,7 @@ Partial Public Class Form1
                     For m_v04 = 0 To 6
                         ' Pod 0's shots use the same projectile box as ship shots, and also pass
                         ' through without being used up.
-                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= B1280 - 300 And _
+                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= ScreenWidth - 300 And _
                         ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) - 10 And _
                         ch_Jiki1_1_Op1_0_Shot1_1_Px(m_v01) <= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) + 40 And _
                         ch_Jiki1_1_Op1_0_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_y(m_v03, m_v04) And _
@@ -520,7 +520,7 @@ Partial Public Class Form1
                 ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) = ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) + ch_Jiki1_1_OP1_1_Shot1_1_Dx(m_v01)
                 ch_Jiki1_1_OP1_1_Shot1_1_Py(m_v01) = ch_Jiki1_1_OP1_1_Shot1_1_Py(m_v01) + ch_Jiki1_1_OP1_1_Shot1_1_Dy(m_v01)
 
-                If ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) >= B1280 + 100 Then
+                If ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) >= ScreenWidth + 100 Then
                     ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) = -5550
                     ch_Jiki1_1_OP1_1_Shot1_1_Py(m_v01) = -5550
                     ch_Jiki1_1_OP1_1_Shot1_1_Active(m_v01) = 0
@@ -528,9 +528,9 @@ Partial Public Class Form1
 
                 'Teki1_1_Tm01
                 For m_v02 = 0 To ch_Teki1_1_MAX
-                    ' Pod 1's shots use the same enemy hit box and B1280 - 200 cutoff as ship
+                    ' Pod 1's shots use the same enemy hit box and ScreenWidth - 200 cutoff as ship
                     ' shots.
-                    If ch_Teki1_1_Px(m_v02) <= B1280 - 200 And _
+                    If ch_Teki1_1_Px(m_v02) <= ScreenWidth - 200 And _
                     ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_Px(m_v02) - 40 And _
                     ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) <= ch_Teki1_1_Px(m_v02) + 30 And _
                     ch_Jiki1_1_OP1_1_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_Py(m_v02) And _
@@ -555,7 +555,7 @@ Partial Public Class Form1
                     For m_v04 = 0 To 6
                         ' Pod 1's shots use the same projectile box as ship shots, and also pass
                         ' through without being used up.
-                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= B1280 - 300 And _
+                        If ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) <= ScreenWidth - 300 And _
                         ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) - 10 And _
                         ch_Jiki1_1_OP1_1_Shot1_1_Px(m_v01) <= ch_Teki1_1_M_Val1_1_0_x(m_v03, m_v04) + 40 And _
                         ch_Jiki1_1_OP1_1_Shot1_1_Py(m_v01) + 30 >= ch_Teki1_1_M_Val1_1_0_y(m_v03, m_v04) And _

@@ -493,7 +493,7 @@ Partial Public Class Form1
 
             ' Index 55 is the only one whose laser is set from this check. Each stage has its own
             ' Set and Move routines for it.
-            If ch_Teki1_1_Px(55) <= B1280 - 50 Then
+            If ch_Teki1_1_Px(55) <= ScreenWidth - 50 Then
 
                 Call SetTeki1_1_E55_B_Laser1_1()
 
@@ -505,7 +505,7 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
 
-            If ch_Teki1_1_Px(55) <= B1280 - 50 Then
+            If ch_Teki1_1_Px(55) <= ScreenWidth - 50 Then
 
                 Call SetTeki1_1_E55_B_Laser1_2()
 
@@ -517,7 +517,7 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
 
-            If ch_Teki1_1_Px(55) <= B1280 - 50 Then
+            If ch_Teki1_1_Px(55) <= ScreenWidth - 50 Then
 
                 Call SetTeki1_1_E55_B_Laser1_3()
 
@@ -533,7 +533,7 @@ Partial Public Class Form1
         ' _0 to _8.
         For i = 20 To ch_Teki1_1_MAX
 
-            If ch_Teki1_1_Px(i) <= B1280 - 60 Then
+            If ch_Teki1_1_Px(i) <= ScreenWidth - 60 Then
 
                 Call SetTeki1_1_E_Val1_1_0(i)
 
@@ -601,40 +601,40 @@ Partial Public Class Form1
 
         End If
 
-        ' The window [0, B1280 - 61] is inclusive at both ends. A negative Px does not pass,
+        ' The window [0, ScreenWidth - 61] is inclusive at both ends. A negative Px does not pass,
         ' unlike the one-sided checks used elsewhere in this handler.
-        If ch_Teki1_1_Px(29) >= 0 And ch_Teki1_1_Px(29) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(29) >= 0 And ch_Teki1_1_Px(29) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(29)
 
         End If
 
-        If ch_Teki1_1_Px(30) >= 0 And ch_Teki1_1_Px(30) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(30) >= 0 And ch_Teki1_1_Px(30) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(30)
 
         End If
 
-        If ch_Teki1_1_Px(31) >= 0 And ch_Teki1_1_Px(31) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(31) >= 0 And ch_Teki1_1_Px(31) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(31)
 
         End If
 
 
-        If ch_Teki1_1_Px(38) >= 0 And ch_Teki1_1_Px(38) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(38) >= 0 And ch_Teki1_1_Px(38) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(38)
 
         End If
 
-        If ch_Teki1_1_Px(39) >= 0 And ch_Teki1_1_Px(39) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(39) >= 0 And ch_Teki1_1_Px(39) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(39)
 
         End If
 
-        If ch_Teki1_1_Px(40) >= 0 And ch_Teki1_1_Px(40) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(40) >= 0 And ch_Teki1_1_Px(40) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36e_1_1(40)
 
@@ -646,49 +646,49 @@ Partial Public Class Form1
 
 
         ' Indices 41 to 46 and 50 to 53 each get two Set calls, while index 54 gets all eight.
-        If ch_Teki1_1_Px(41) >= 0 And ch_Teki1_1_Px(41) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(41) >= 0 And ch_Teki1_1_Px(41) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(41)
             Call SetTeki1_1Val36_1_2_1(41)
 
         End If
 
-        If ch_Teki1_1_Px(42) >= 0 And ch_Teki1_1_Px(42) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(42) >= 0 And ch_Teki1_1_Px(42) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(42)
             Call SetTeki1_1Val36_1_2_1(42)
 
         End If
 
-        If ch_Teki1_1_Px(43) >= 0 And ch_Teki1_1_Px(43) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(43) >= 0 And ch_Teki1_1_Px(43) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(43)
             Call SetTeki1_1Val36_1_2_1(43)
 
         End If
 
-        If ch_Teki1_1_Px(44) >= 0 And ch_Teki1_1_Px(44) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(44) >= 0 And ch_Teki1_1_Px(44) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(44)
             Call SetTeki1_1Val36_1_2_1(44)
 
         End If
 
-        If ch_Teki1_1_Px(45) >= 0 And ch_Teki1_1_Px(45) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(45) >= 0 And ch_Teki1_1_Px(45) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(45)
             Call SetTeki1_1Val36_1_2_1(45)
 
         End If
 
-        If ch_Teki1_1_Px(46) >= 0 And ch_Teki1_1_Px(46) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(46) >= 0 And ch_Teki1_1_Px(46) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(46)
             Call SetTeki1_1Val36_1_2_1(46)
 
         End If
 
-        If ch_Teki1_1_Px(50) >= 0 And ch_Teki1_1_Px(50) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(50) >= 0 And ch_Teki1_1_Px(50) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(50)
             Call SetTeki1_1Val36_1_2_1(50)
@@ -696,14 +696,14 @@ Partial Public Class Form1
         End If
 
 
-        If ch_Teki1_1_Px(51) >= 0 And ch_Teki1_1_Px(51) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(51) >= 0 And ch_Teki1_1_Px(51) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(51)
             Call SetTeki1_1Val36_1_2_1(51)
 
         End If
 
-        If ch_Teki1_1_Px(52) >= 0 And ch_Teki1_1_Px(52) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(52) >= 0 And ch_Teki1_1_Px(52) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(52)
             Call SetTeki1_1Val36_1_2_1(52)
@@ -711,14 +711,14 @@ Partial Public Class Form1
         End If
 
 
-        If ch_Teki1_1_Px(53) >= 0 And ch_Teki1_1_Px(53) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(53) >= 0 And ch_Teki1_1_Px(53) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(53)
             Call SetTeki1_1Val36_1_2_1(53)
 
         End If
 
-        If ch_Teki1_1_Px(54) >= 0 And ch_Teki1_1_Px(54) <= B1280 - 61 Then
+        If ch_Teki1_1_Px(54) >= 0 And ch_Teki1_1_Px(54) <= ScreenWidth - 61 Then
 
             Call SetTeki1_1Val36_1_1_1(54)
             Call SetTeki1_1Val36_1_1_2(54)
@@ -735,7 +735,7 @@ Partial Public Class Form1
         ' This is true for every stage value that the wrap below produces.
         If m_Back_No = 1 Or m_Back_No = 2 Or m_Back_No = 3 Then
 
-            If ch_Teki1_1_Px(55) >= 0 And ch_Teki1_1_Px(55) <= B1280 - 61 Then
+            If ch_Teki1_1_Px(55) >= 0 And ch_Teki1_1_Px(55) <= ScreenWidth - 61 Then
 
                 Call SetTeki1_1Val36_1_1_1(55)
                 Call SetTeki1_1Val36_1_1_2(55)
@@ -761,9 +761,9 @@ Partial Public Class Form1
         Call MoveTeki1_1Val36_1_2_3()
         Call MoveTeki1_1Val36_1_2_4()
 
-        ' This window is 100 narrower than the B1280 - 61 one above. The B routines for index 55
+        ' This window is 100 narrower than the ScreenWidth - 61 one above. The B routines for index 55
         ' therefore start later than its other Val36 routines.
-        If ch_Teki1_1_Px(55) >= 0 And ch_Teki1_1_Px(55) <= B1280 - 161 Then
+        If ch_Teki1_1_Px(55) >= 0 And ch_Teki1_1_Px(55) <= ScreenWidth - 161 Then
 
             Call SetTeki1_1Val36_B_1_1_1(55)
             Call SetTeki1_1Val36_B_1_2_1(55)
@@ -776,12 +776,12 @@ Partial Public Class Form1
         If True Then
 
 
-            ' Only indices 26 to 110 are considered here, with the widest threshold, B1280 - 30.
-            ' Because the test is Px <= B1280 - 30, these routines trigger before the B1280 - 60
+            ' Only indices 26 to 110 are considered here, with the widest threshold, ScreenWidth - 30.
+            ' Because the test is Px <= ScreenWidth - 30, these routines trigger before the ScreenWidth - 60
             ' group above does.
             For i = 26 To ch_Teki1_1_MAX
 
-                If ch_Teki1_1_Px(i) <= B1280 - 30 Then
+                If ch_Teki1_1_Px(i) <= ScreenWidth - 30 Then
 
                     Call SetTeki1_1_L_Val1_8_b_1_1_0(i)
 
@@ -861,7 +861,7 @@ Partial Public Class Form1
 
                 ' Both ends of the clock window are inclusive, so this is active for 1801 ticks
                 ' per stage (200 through 2000).
-                If m_GameTime >= 200 And m_GameTime <= 2000 And ch_Teki1_1_Px(i) <= B1280 - 200 Then
+                If m_GameTime >= 200 And m_GameTime <= 2000 And ch_Teki1_1_Px(i) <= ScreenWidth - 200 Then
 
                     Call SetTeki1_1_M_Val1_1_0(i)
 
