@@ -52,8 +52,8 @@ Partial Public Class Form1
         ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_St = ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_St + 1
 
         ' The counter is raised before the test, so calls with counter 1 to 5 launch options 1 to
-        ' 5 in turn and 6 to 19 launch nothing. At 20 it returns to 0, and the pattern repeats
-        ' every 20 calls.
+        ' 5 in turn and 6 to 19 launch nothing. At 20 option 0 launches and the counter returns to
+        ' 0, and the pattern repeats every 20 calls.
         Select Case ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_St
 
             Case 0
@@ -70,6 +70,7 @@ Partial Public Class Form1
                 PutJiki1_1_Op1_1_Val1nt4d5w_1_1_0(5)
 
             Case Is >= 20
+                PutJiki1_1_Op1_1_Val1nt4d5w_1_1_0(0)
                 ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_0_St = 0
 
         End Select
@@ -240,6 +241,7 @@ Partial Public Class Form1
                 PutJiki1_1_Op1_1_Val1nt4d5w_1_1_1(5)
 
             Case Is >= 20
+                PutJiki1_1_Op1_1_Val1nt4d5w_1_1_1(0)
                 ch_Jiki1_1_Op1_1_Val1nt4d5w_1_1_1_St = 0
 
         End Select

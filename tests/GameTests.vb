@@ -116,6 +116,7 @@ Public Class GameTests
     Public Sub SpecialKeyLaunchesItsFamilyAndItsShotsMove(ByVal key As Keys, ByVal families As String)
         Using g As New Game()
             g.TickTo(201)
+            Dim start As Integer = g.F("m_GameTime")
             g.Down(key) : g.Tick(25) : g.Down(Keys.Right)
             For Each f As String In families.Split(" "c)
                 Dim x As String = f & If(f.Contains("Laser"), "Px", "x")
@@ -123,6 +124,13 @@ Public Class GameTests
                 Dim before As Integer() = g.Values(x)
                 g.Tick()
                 Assert.NotEqual(before, g.Values(x))
+            Next
+            ' A spread's option 0 launches from its stream's shot 0 on a call that wraps the spread's
+            ' counter, by the 100th frame.
+            g.TickTo(start + 100)
+            For Each f As String In families.Split(" "c).Where(Function(n) n.Contains("5w"))
+                Dim active As Array = g.F(f & "active")
+                Assert.Contains(1, g.Values(f & "active").Take(active.Length \ active.GetLength(0)))
             Next
         End Using
     End Sub
